@@ -52,3 +52,13 @@ Public Module ADB_모듈
         End Function
     End Class
 End Module
+
+Partial Public Module 트리뷰_모듈
+    Public Class 검색기기목록
+        Public Shared Sub 셋_ADB_KILL()
+        End Sub
+        Public Shared Function 겟_와이파이확인(ByVal 글 As String) As Integer
+            Return 0
+        End Function
+    End Class
+End Module
