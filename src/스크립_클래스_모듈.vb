@@ -9,7 +9,7 @@ Public Module 스크립_클래스_모듈
     End Sub
 End Module
 
-Public Class C_MACRO_SET
+Partial Public Class C_MACRO_SET
     Public 게임명 As String = ""
     Public 게임이니셜 As String = ""
     Public 스크립해상도 As New Point(800, 480)
@@ -22,13 +22,13 @@ Public Class C_MACRO_SET
     Public 이미지변수 As New L_TREENode
     Public 컨트롤변수 As New List(Of 옵션_컨트롤) From {New 옵션_컨트롤}
     Public 컨트롤밑줄(11, 9) As Integer
+    ' One entry per 스텝 record, in file order: 제목, 타입, 대상, 값, 딜레이, 성공, 실패 (SCRIPT.md).
+    Public 스텝변수 As New List(Of String())
 
     Public Function 스크립_불러오기_루틴(ByVal 파일명 As String) As Boolean
         Return False
     End Function
     Public Sub 리스트_이미지저장_루틴(ByVal 파일명 As String)
-    End Sub
-    Public Sub 셋_스킬스크립()
     End Sub
     Public Function 배열검색2노드_루틴(ByVal 이름 As String, ByVal 시작 As String, ByRef KET As Integer, ByVal 깊이 As Integer) As L_TREENode
         Return Nothing
