@@ -476,7 +476,7 @@ Public Class 플레이어_접속_폼
             ' The match is on the full path, so SCRIPT.ST1 and any path containing 샘플 are left
             ' out. For example, "...\SCRIPT\abc.ST1" is shown as "abc".
             If InStr(스크립파일리스트(검색파일수), "SCRIPT.ST1", CompareMethod.Text) = 0 And InStr(스크립파일리스트(검색파일수), "샘플", CompareMethod.Text) = 0 Then
-                스크립트이름_콤보.Items.Add(스크립파일리스트(검색파일수).Replace(My.Application.Info.DirectoryPath & "\SCRIPT\", "").Replace(".ST1", ""))
+                스크립트이름_콤보.Items.Add(IO.Path.GetFileName(스크립파일리스트(검색파일수)).Replace(".ST1", ""))
             End If
         Next
         If 스크립트이름_콤보.Items.Count = 0 Then

@@ -129,7 +129,7 @@ Partial Public Class 플레이어_제어_폼
                 ' 2003-01-01, columns 3 and 4 give "03". This only works if the short date starts
                 ' with a four-digit year.
                 Dim oList As New ListViewItem(Mid(localdate(A), 3, 2))
-                oList.SubItems.Add(files(A).Replace(My.Application.Info.DirectoryPath & "\SET\", "").Replace("." & C_창이름 & "S", ""))
+                oList.SubItems.Add(IO.Path.GetFileName(files(A)).Replace("." & C_창이름 & "S", ""))
 
                 ' Column 7 is the last digit of the month, so "1" (January) means checked and "2"
                 ' means unchecked.
@@ -179,7 +179,7 @@ Partial Public Class 플레이어_제어_폼
         Dim localdate() As String
 
         For A = 0 To files.Length - 1
-            셋팅_선택_콤보.Items.Add(files(A).Replace(My.Application.Info.DirectoryPath & "\SET\", "").Replace("." & C_창이름 & "S", ""))
+            셋팅_선택_콤보.Items.Add(IO.Path.GetFileName(files(A)).Replace("." & C_창이름 & "S", ""))
         Next
 
         ' With no setting files, only the default entry is offered. The multi entry and the list
@@ -198,7 +198,7 @@ Partial Public Class 플레이어_제어_폼
         For A = 0 To files.Length - 1
             localdate(A) = File.GetCreationTime(files(A)).ToShortDateString
             Dim oList As New ListViewItem(Mid(localdate(A), 3, 2))
-            oList.SubItems.Add(files(A).Replace(My.Application.Info.DirectoryPath & "\SET\", "").Replace("." & C_창이름 & "S", ""))
+            oList.SubItems.Add(IO.Path.GetFileName(files(A)).Replace("." & C_창이름 & "S", ""))
             ' The same check-mark rule as the multi list: a month ending in 1 marks the row
             ' checked.
             If Mid(localdate(A), 7, 1) = "1" Then

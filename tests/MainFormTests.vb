@@ -11,7 +11,7 @@ Public Class 메인폼Tests
         Assert.IsTrue(메인.Visible)
         Assert.AreSame(메인.접속폼_패널, C_접속폼.Parent)
         Assert.IsTrue(메인.접속폼_패널.Visible)
-        StringAssert.EndsWith(버전, 메인.메인_타이틀.Text)
+        StringAssert.EndsWith(버전, 시작제목)
     End Sub
 
     <Test>

@@ -18,8 +18,11 @@ Public Class 테스트준비
         폴더복사(Path.Combine(루트, "stubs", "device"), Path.Combine(C_실행경로, "ADB", "device"))
         폴더복사(Path.Combine(루트, "stubs", "SCRIPT"), Path.Combine(C_실행경로, "SCRIPT"))
         My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\Ixtedex", False)
+        ' The test thread runs the window as Application.Run would, so workers report back to it.
+        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         응답타이머.Start()
         My.MyProject.Forms.플레이어_메인_폼.Show()
+        시작제목 = My.MyProject.Forms.플레이어_메인_폼.메인_타이틀.Text
         대기(Function() C_접속폼.디바이스_리스트_뷰.RowCount > 0, 5000)
     End Sub
 
@@ -38,6 +41,8 @@ End Class
 ''' What a user does: clicks, keys, answers to message boxes, and waiting while the window works.
 ''' </summary>
 Public Module 테스트도구
+    ''' <summary>The main window's title as the start left it.</summary>
+    Public 시작제목 As String
     ''' <summary>Every message box text shown so far, in order.</summary>
     Public 메시지들 As New List(Of String)
     ''' <summary>How the next message boxes are answered.</summary>
