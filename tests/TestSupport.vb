@@ -2,6 +2,30 @@ Imports System.Reflection
 Imports System.Threading
 
 <Assembly: Apartment(ApartmentState.STA)>
+<Assembly: 창문맥>
+
+''' <summary>
+''' NUnit gives each test a plain synchronization context; the program's workers report back to the
+''' window's thread only through the Windows Forms one, as under Application.Run.
+''' </summary>
+<AttributeUsage(AttributeTargets.Assembly)>
+Public Class 창문맥Attribute
+    Inherits Attribute
+    Implements ITestAction
+
+    Public Sub BeforeTest(test As Interfaces.ITest) Implements ITestAction.BeforeTest
+        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+    End Sub
+
+    Public Sub AfterTest(test As Interfaces.ITest) Implements ITestAction.AfterTest
+    End Sub
+
+    Public ReadOnly Property Targets As ActionTargets Implements ITestAction.Targets
+        Get
+            Return ActionTargets.Test
+        End Get
+    End Property
+End Class
 
 ''' <summary>
 ''' Lays the stand-in phone and the example script beside the program, as the README's start
@@ -18,7 +42,6 @@ Public Class 테스트준비
         폴더복사(Path.Combine(루트, "stubs", "device"), Path.Combine(C_실행경로, "ADB", "device"))
         폴더복사(Path.Combine(루트, "stubs", "SCRIPT"), Path.Combine(C_실행경로, "SCRIPT"))
         My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\Ixtedex", False)
-        ' The test thread runs the window as Application.Run would, so workers report back to it.
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         응답타이머.Start()
         My.MyProject.Forms.플레이어_메인_폼.Show()

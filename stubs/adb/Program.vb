@@ -1,7 +1,9 @@
 ' A stand-in for adb and the phones behind it. No phone can be had where the program is built and
 ' tested, so this console program answers the adb command lines that ADB_CLASS sends, as adb does.
 ' Its phones are the folders of device\ beside it, each named by its USB serial and holding model,
-' screen.png (what the phone shows) and, when the phone is reachable over Wi-Fi, address (ip:port).
+' screen.png (what the phone shows), address (ip:port) when the phone is reachable over Wi-Fi, and
+' state when it is in another state than "device" (such as recovery). Commands sent to the phone
+' (tcpip, shell input ..., reboot ...) are appended to its input.log.
 ' device\connected keeps the connected addresses. It opens no socket: no address is ever dialled.
 Imports System.IO
 Imports System.Drawing
@@ -25,7 +27,7 @@ Module 스탠드인_모듈
             Case "devices"
                 Console.WriteLine("List of devices attached")
                 For Each 보이는기기 As String In 기기목록()
-                    Console.WriteLine(보이는기기 & vbTab & "device model:" & 모델(폰폴더(보이는기기)))
+                    Console.WriteLine(보이는기기 & vbTab & 상태(폰폴더(보이는기기)) & " model:" & 모델(폰폴더(보이는기기)))
                 Next
                 Console.WriteLine()
                 Return 0
@@ -57,8 +59,9 @@ Module 스탠드인_모듈
         Dim 명령줄 As String = String.Join(" ", 목록)
         Select Case True
             Case 명령줄 = "get-state"
-                Console.WriteLine("device")
+                Console.WriteLine(상태(폰))
             Case 목록(0) = "tcpip"
+                File.AppendAllText(Path.Combine(폰, "input.log"), 명령줄 & vbLf)
                 Console.WriteLine("restarting in TCP mode port: " & 목록(1))
             Case 명령줄 = "shell getprop ro.product.model"
                 Console.WriteLine(모델(폰))
@@ -77,15 +80,15 @@ Module 스탠드인_모듈
         Return 0
     End Function
 
-    ''' <summary>What adb sees: each phone folder by its serial, then each connected address.</summary>
+    ''' <summary>What adb sees: each connected address, then each phone folder by its serial.</summary>
     Function 기기목록() As List(Of String)
         Dim 목록 As New List(Of String)
         If Not Directory.Exists(기기폴더) Then Return 목록
-        For Each 폴더 As String In Directory.GetDirectories(기기폴더).OrderBy(Function(글) 글)
-            목록.Add(Path.GetFileName(폴더))
-        Next
         For Each 주소 As String In 연결목록()
             If 주소폰(주소) <> "" Then 목록.Add(주소)
+        Next
+        For Each 폴더 As String In Directory.GetDirectories(기기폴더).OrderBy(Function(글) 글)
+            목록.Add(Path.GetFileName(폴더))
         Next
         Return 목록
     End Function
@@ -110,6 +113,11 @@ Module 스탠드인_모듈
         If Directory.Exists(Path.Combine(기기폴더, 아이디)) Then Return Path.Combine(기기폴더, 아이디)
         If 연결목록().Contains(아이디) Then Return 주소폰(아이디)
         Return ""
+    End Function
+
+    Function 상태(ByVal 폰 As String) As String
+        If File.Exists(Path.Combine(폰, "state")) Then Return File.ReadAllText(Path.Combine(폰, "state")).Trim
+        Return "device"
     End Function
 
     Function 모델(ByVal 폰 As String) As String
