@@ -232,7 +232,7 @@ Partial Class 플레이어_접속_폼
         Me.디바이스_리스트_뷰.Name = "디바이스_리스트_뷰"
         Me.디바이스_리스트_뷰.ReadOnly = True
         Me.디바이스_리스트_뷰.RowHeadersVisible = False
-        Me.디바이스_리스트_뷰.RowTemplate.Height = 15
+        Me.디바이스_리스트_뷰.RowTemplate.Height = 22
         Me.디바이스_리스트_뷰.RowTemplate.ReadOnly = True
         Me.디바이스_리스트_뷰.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.디바이스_리스트_뷰.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect

@@ -107,6 +107,8 @@ Public Class 플레이어_접속_폼
                 End Try
                 ' Any result other than a match ends automatic start with -1.
                 If Au = 0 Then Au = -1
+                ' Mono raises Shown during the wait above, before Au is 1, so the phone is picked here.
+                If Au = 1 Then OnShown(EventArgs.Empty)
 
 
             End If
