@@ -15,7 +15,7 @@ Public Module 스크립_클래스_모듈
         If 모드 = 3 Then
             스캔 = "<html style=""height:100%""><head><meta charset=""utf-8""></head>" &
                    "<body style=""margin:0;height:100%;overflow:hidden"">" &
-                   "<iframe src=""" & Net.WebUtility.HtmlEncode(C_스크립.채팅주소) & """ style=""border:0;width:100%;height:100%""></iframe>" &
+                   "<iframe src=""" & C_스크립.채팅주소.Replace("&", "&amp;").Replace("""", "&quot;") & """ style=""border:0;width:100%;height:100%""></iframe>" &
                    "</body></html>"
         End If
     End Sub
