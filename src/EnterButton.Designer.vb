@@ -146,7 +146,7 @@ Partial Class 플레이어_미리보기_폼
         Me.좌표클릭_라벨.ForeColor = System.Drawing.Color.Yellow
         Me.좌표클릭_라벨.Location = New System.Drawing.Point(309, 4)
         Me.좌표클릭_라벨.Name = "좌표클릭_라벨"
-        Me.좌표클릭_라벨.Size = New System.Drawing.Size(130, 12)
+        Me.좌표클릭_라벨.Size = New System.Drawing.Size(130, 15)
         Me.좌표클릭_라벨.TabIndex = 24
         Me.좌표클릭_라벨.Text = "시작아이콘:X | Y"
         Me.좌표클릭_라벨.TextAlign = System.Drawing.ContentAlignment.TopRight
@@ -231,7 +231,7 @@ Partial Class 플레이어_미리보기_폼
         Me.좌표표시_라벨.ForeColor = System.Drawing.Color.White
         Me.좌표표시_라벨.Location = New System.Drawing.Point(128, 4)
         Me.좌표표시_라벨.Name = "좌표표시_라벨"
-        Me.좌표표시_라벨.Size = New System.Drawing.Size(68, 12)
+        Me.좌표표시_라벨.Size = New System.Drawing.Size(68, 15)
         Me.좌표표시_라벨.TabIndex = 16
         Me.좌표표시_라벨.Text = "X | Y"
         Me.좌표표시_라벨.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -73,6 +73,9 @@ Public Class 플레이어_메인_폼
         메인폼위치(1).Height = 46 + (C_창캡션 + C_창두께 * 2)
 
         레이븐창_확대축소(0)
+        ' Mono does not lay out a hidden control when its form is resized, and later anchors it by
+        ' its stale size; the hidden panel gets the designer's 9 and 8 pixel right and bottom margins.
+        제어폼_패널.Size = New Size(ClientSize.Width - 18, ClientSize.Height - 39)
 
         ' A Form must have TopLevel set to False before it can be added to a panel's Controls.
         ' Adding a top-level form throws ArgumentException.

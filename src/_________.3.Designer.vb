@@ -400,7 +400,7 @@ Partial Class 플레이어_제어_폼
         Me.타이머_라벨.ForeColor = System.Drawing.Color.White
         Me.타이머_라벨.Location = New System.Drawing.Point(2, 19)
         Me.타이머_라벨.Name = "타이머_라벨"
-        Me.타이머_라벨.Size = New System.Drawing.Size(58, 12)
+        Me.타이머_라벨.Size = New System.Drawing.Size(58, 15)
         Me.타이머_라벨.TabIndex = 65
         Me.타이머_라벨.Text = "00:00:00"
         Me.타이머_라벨.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -208,7 +208,7 @@ Partial Class 플레이어_메인_폼
         Me.상황_라벨.ForeColor = System.Drawing.Color.Black
         Me.상황_라벨.Location = New System.Drawing.Point(227, 7)
         Me.상황_라벨.Name = "상황_라벨"
-        Me.상황_라벨.Size = New System.Drawing.Size(161, 13)
+        Me.상황_라벨.Size = New System.Drawing.Size(161, 15)
         Me.상황_라벨.TabIndex = 18
         Me.상황_라벨.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
