@@ -9,12 +9,6 @@ Public Class ADBTests
     ''' <summary>Every text the status label showed during the test: the control screen writes over it.</summary>
     Private 상황들 As New List(Of String)
 
-    Private ReadOnly Property 메인 As 플레이어_메인_폼
-        Get
-            Return My.MyProject.Forms.플레이어_메인_폼
-        End Get
-    End Property
-
     <SetUp>
     Public Sub 준비()
         상황들.Clear()

@@ -1,11 +1,5 @@
 <TestFixture>
 Public Class 메인폼Tests
-    Private ReadOnly Property 메인 As 플레이어_메인_폼
-        Get
-            Return My.MyProject.Forms.플레이어_메인_폼
-        End Get
-    End Property
-
     <Test>
     Public Sub 시작하면_접속화면이_메인창_안에_있다()
         Assert.IsTrue(메인.Visible)

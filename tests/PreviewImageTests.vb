@@ -16,15 +16,7 @@ Public Class 미리보기이미지Tests
 
     <SetUp>
     Public Sub 준비()
-        Dim 메인 = My.MyProject.Forms.플레이어_메인_폼
-        If Not 메인.제어폼_패널.Visible Or C_스크립.게임명 <> "데모게임" Then
-            If 메인.제어폼_패널.Visible Then 클릭(메인.작업창_종료_버튼)
-            C_접속폼.스크립트이름_콤보.SelectedItem = C_접속폼.스크립트이름_콤보.Items.Cast(Of String).First(Function(이름) 이름.EndsWith("데모게임"))
-            C_접속폼.디바이스_리스트_뷰.Rows.Cast(Of DataGridViewRow).First(Function(줄) 줄.Cells(0).Value = "EMU0001").Selected = True
-            클릭(C_접속폼.USB연결_라벨)
-            클릭(C_접속폼.메세지_오케이_버튼)
-            Assert.IsTrue(대기(Function() 메인.제어폼_패널.Visible, 10000), "USB 연결")
-        End If
+        예제_USB연결()
         C_제어폼.셋팅_선택_콤보.SelectedItem = C_제어폼.셋팅_선택_콤보.Items.Cast(Of String).First(Function(이름) 이름.EndsWith("기본설정"))
         설정 = Path.Combine(C_실행경로, "SET", C_선택셋팅파일명 & "." & C_창이름 & "S")
         원래설정 = If(File.Exists(설정), File.ReadAllBytes(설정), Nothing)
@@ -51,7 +43,7 @@ Public Class 미리보기이미지Tests
         C_컨트롤폼.좌표해상도조절()
         C_제어폼.C_시작아이콘위치 = 원래아이콘
         폼.셋_좌표영역(New Rectangle(원래아이콘.X - 10, 원래아이콘.Y - 10, 20, 20))
-        My.MyProject.Forms.플레이어_메인_폼.Size = 원래크기
+        메인.Size = 원래크기
     End Sub
 
     ''' <summary>Opens the preview (with 버튼, else the control form's) and waits for the picture.</summary>
@@ -210,8 +202,9 @@ Public Class 미리보기이미지Tests
     End Sub
 
     <Test>
-    Public Sub 다시찍기_적용_저장은_새그림을_스크립에_넣는다()
+    Public Sub 다시찍기_적용_저장은_새그림을_스크립에_넣고_그_그림만_바꾼다()
         화면칠하기(노드("시작버튼").XYWH, Color.Magenta)
+        Dim 전줄 = File.ReadAllLines(스크립), 전 = C_스크립
         이미지고르기("버튼들", 200)
         클릭(이미지창.이미지_다시찍기_버튼)
         Assert.AreEqual(New Size(80, 80), 프리뷰.Size)
@@ -220,37 +213,22 @@ Public Class 미리보기이미지Tests
         클릭(이미지창.이미지_적용_버튼)
         Assert.AreEqual(자홍, 점(노드("시작버튼").IMG, 40, 40))
         Assert.IsTrue(이미지창.이미지_저장_버튼.Enabled)
-        Dim 전 = C_스크립
         클릭(이미지창.이미지_저장_버튼)
         Assert.AreNotSame(전, C_스크립)
-        Assert.AreEqual(자홍, 점(노드("시작버튼").IMG, 40, 40))
-    End Sub
 
-    ' ---- rules ----
-
-    <Test>
-    Public Sub 다시찍기_저장_다시읽기는_그_그림만_바꾼다()
-        Dim 색 As Color = Color.FromArgb(255, 10, 200, 30)
-        화면칠하기(노드("보라링").XYWH, 색)
-        Dim 전줄 = File.ReadAllLines(스크립), 전 = C_스크립
-        이미지고르기("보라링", 20)
-        클릭(이미지창.이미지_다시찍기_버튼)
-        클릭(이미지창.이미지_적용_버튼)
-        클릭(이미지창.이미지_저장_버튼)
-
-        Dim 후줄 = File.ReadAllLines(스크립), 다시 As New C_MACRO_SET
-        Assert.IsTrue(다시.스크립_불러오기_루틴(스크립))
+        ' Only that image changed: every other line stays, the other images keep their pixels.
+        Dim 후줄 = File.ReadAllLines(스크립)
         Assert.AreEqual(전줄.Length, 후줄.Length)
         For i = 0 To 전줄.Length - 1
             If Not 전줄(i).StartsWith("이미지↔") Then Assert.AreEqual(전줄(i), 후줄(i)) : Continue For
             StringAssert.StartsWith(전줄(i).Substring(0, 전줄(i).LastIndexOf("↔") + 1), 후줄(i))
             Dim 이름 As String = 전줄(i).Split("↔"c)(1)
-            Dim 옛 = 노드(이름, 전).IMG, 새 = 노드(이름, 다시).IMG
+            Dim 옛 = 노드(이름, 전).IMG, 새 = 노드(이름).IMG
             If 옛 Is Nothing Then Assert.IsNull(새) : Continue For
             Assert.AreEqual(옛.Size, 새.Size, 이름)
             For y = 0 To 옛.Height - 1
                 For x = 0 To 옛.Width - 1
-                    Assert.AreEqual(If(이름 = "보라링", 색, 옛.GetPixel(x, y)).ToArgb, 새.GetPixel(x, y).ToArgb, 이름)
+                    Assert.AreEqual(If(이름 = "시작버튼", 자홍, 옛.GetPixel(x, y).ToArgb), 새.GetPixel(x, y).ToArgb, 이름)
                 Next
             Next
         Next

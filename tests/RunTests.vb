@@ -11,22 +11,9 @@ Public Class 실행Tests
     Private 원래화면 As String = Path.GetFullPath(Path.Combine(C_실행경로, "..", "..", "stubs", "device", "EMU0001", "screen.png"))
     Private 배경 As Color
 
-    Private ReadOnly Property 메인 As 플레이어_메인_폼
-        Get
-            Return My.MyProject.Forms.플레이어_메인_폼
-        End Get
-    End Property
-
     <SetUp>
     Public Sub 준비()
-        If Not 메인.제어폼_패널.Visible Or C_스크립.게임명 <> "데모게임" Then
-            If 메인.제어폼_패널.Visible Then 클릭(메인.작업창_종료_버튼)
-            C_접속폼.스크립트이름_콤보.SelectedItem = C_접속폼.스크립트이름_콤보.Items.Cast(Of String).First(Function(이름) 이름.EndsWith("데모게임"))
-            C_접속폼.디바이스_리스트_뷰.Rows.Cast(Of DataGridViewRow).First(Function(줄) 줄.Cells(0).Value = "EMU0001").Selected = True
-            클릭(C_접속폼.USB연결_라벨)
-            클릭(C_접속폼.메세지_오케이_버튼)
-            Assert.IsTrue(대기(Function() 메인.제어폼_패널.Visible And C_스크립.스텝변수.Count > 0, 10000))
-        End If
+        예제_USB연결()
         원래스텝 = C_스크립.스텝변수
         Dim 기본 = C_제어폼.셋팅_선택_콤보.Items.Cast(Of String).FirstOrDefault(Function(이름) 이름.EndsWith("기본설정"))
         If 기본 IsNot Nothing Then C_제어폼.셋팅_선택_콤보.SelectedItem = 기본

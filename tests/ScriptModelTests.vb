@@ -9,12 +9,6 @@ Public Class 스크립모델Tests
     Private ReadOnly 설정폴더 As String = Path.Combine(C_실행경로, "SET")
     Private KET As Integer
 
-    Private ReadOnly Property 메인 As 플레이어_메인_폼
-        Get
-            Return My.MyProject.Forms.플레이어_메인_폼
-        End Get
-    End Property
-
     ''' <summary>Back to the connect screen if need be, then 스크립 and USB 연결 on the stand-in phone.</summary>
     Private Sub USB연결(Optional ByVal 스크립 As String = "데모게임")
         If 메인.제어폼_패널.Visible Then 클릭(메인.작업창_종료_버튼)
@@ -364,30 +358,5 @@ Public Class 스크립모델Tests
         For XYDEF2 = 0 To 2
             Assert.AreEqual(New Rectangle(200, 80, 80, 32), 스크립.셋_스케일렉트(렉트, XYDEF2))
         Next
-    End Sub
-
-    <Test>
-    Public Sub 이미지저장은_이미지_줄의_그림만_바꾼다()
-        Dim 경로 As String = 임시스크립("이미지저장", 예제줄())
-        Dim 전 = File.ReadAllLines(경로)
-        Dim 스크립 As New C_MACRO_SET
-        스크립.스크립_불러오기_루틴(경로)
-        Dim 빨강 As New Bitmap(80, 80)
-        Using 붓 = Graphics.FromImage(빨강)
-            붓.Clear(Color.Red)
-        End Using
-        스크립.배열검색2노드_루틴("시작버튼", "0", KET, -99).IMG = 빨강
-        스크립.리스트_이미지저장_루틴(경로)
-
-        Dim 후 = File.ReadAllLines(경로)
-        Assert.AreEqual(전.Length, 후.Length)
-        For i = 0 To 전.Length - 1
-            Dim 앞 As String = If(전(i).StartsWith("이미지↔"), 전(i).Substring(0, 전(i).LastIndexOf("↔")), 전(i))
-            StringAssert.StartsWith(앞, 후(i))
-        Next
-        Dim 다시 As New C_MACRO_SET
-        Assert.IsTrue(다시.스크립_불러오기_루틴(경로))
-        Assert.AreEqual(Color.Red.ToArgb, 다시.배열검색2노드_루틴("시작버튼", "0", KET, -99).IMG.GetPixel(5, 5).ToArgb)
-        Assert.AreEqual(스크립.배열검색2노드_루틴("보라링", "0", KET, -99).IMG.GetPixel(45, 10), 다시.배열검색2노드_루틴("보라링", "0", KET, -99).IMG.GetPixel(45, 10))
     End Sub
 End Class

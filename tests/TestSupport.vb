@@ -44,8 +44,8 @@ Public Class 테스트준비
         My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\Ixtedex", False)
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         응답타이머.Start()
-        My.MyProject.Forms.플레이어_메인_폼.Show()
-        시작제목 = My.MyProject.Forms.플레이어_메인_폼.메인_타이틀.Text
+        메인.Show()
+        시작제목 = 메인.메인_타이틀.Text
         대기(Function() C_접속폼.디바이스_리스트_뷰.RowCount > 0, 5000)
     End Sub
 
@@ -66,6 +66,12 @@ End Class
 Public Module 테스트도구
     ''' <summary>The main window's title as the start left it.</summary>
     Public 시작제목 As String
+
+    Public ReadOnly Property 메인 As 플레이어_메인_폼
+        Get
+            Return My.MyProject.Forms.플레이어_메인_폼
+        End Get
+    End Property
     ''' <summary>Every message box text shown so far, in order.</summary>
     Public 메시지들 As New List(Of String)
     ''' <summary>How the next message boxes are answered.</summary>
@@ -79,6 +85,17 @@ Public Module 테스트도구
                 창.DialogResult = 응답
             End If
         Next
+    End Sub
+
+    ''' <summary>Brings the program to the example script's control screen over USB, as a user does.</summary>
+    Public Sub 예제_USB연결()
+        If 메인.제어폼_패널.Visible And C_스크립.게임명 = "데모게임" Then Exit Sub
+        If 메인.제어폼_패널.Visible Then 클릭(메인.작업창_종료_버튼)
+        C_접속폼.스크립트이름_콤보.SelectedItem = "데모게임"
+        C_접속폼.디바이스_리스트_뷰.Rows.Cast(Of DataGridViewRow).First(Function(줄) 줄.Cells(0).Value = "EMU0001").Selected = True
+        클릭(C_접속폼.USB연결_라벨)
+        클릭(C_접속폼.메세지_오케이_버튼)
+        Assert.IsTrue(대기(Function() 메인.제어폼_패널.Visible And C_스크립.스텝변수.Count > 0, 10000), "USB 연결")
     End Sub
 
     ''' <summary>Pumps the window's events until 조건 holds or 최대 milliseconds pass; returns 조건.</summary>
