@@ -74,8 +74,10 @@ Public Class 플레이어_메인_폼
 
         레이븐창_확대축소(0)
         ' Mono does not lay out a hidden control when its form is resized, and later anchors it by
-        ' its stale size; the hidden panel gets the designer's 9 and 8 pixel right and bottom margins.
+        ' its stale size; the hidden panel gets the designer's 9 and 8 pixel right and bottom margins,
+        ' and the control form its size.
         제어폼_패널.Size = New Size(ClientSize.Width - 18, ClientSize.Height - 39)
+        서브창_리사이즈()
 
         ' A Form must have TopLevel set to False before it can be added to a panel's Controls.
         ' Adding a top-level form throws ArgumentException.
@@ -135,17 +137,18 @@ Public Class 플레이어_메인_폼
 #Region "메인 폼 크기조절"
     ''' <summary>
     ''' 눌림 is 0 when idle, 1 when moving, 2 for the bottom-right corner, 3 for the right edge and 4
-    ''' for the bottom edge. The zones are 8 pixels wide. The corner is tested first so it wins over
-    ''' the edges. The right edge counts only below Y 28, which keeps the title bar clear.
+    ''' for the bottom edge. The zones are 8 pixels wide, inside the client area (Mono counts a
+    ''' border into this borderless form's Width and Height). The corner is tested first so it
+    ''' wins over the edges. The right edge counts only below Y 28, which keeps the title bar clear.
     ''' </summary>
     Private Sub 플레이어_메인_폼_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove  '<<폼_이동 마우스 위치 커서
 
         If 눌림 = 0 Then
-            If (Me.Width - e.X) < 8 And (Me.Height - e.Y) < 8 Then
+            If (ClientSize.Width - e.X) < 8 And (ClientSize.Height - e.Y) < 8 Then
                 Me.Cursor = Cursors.SizeNWSE
-            ElseIf (Me.Width - e.X) < 8 And e.Y > 28 Then
+            ElseIf (ClientSize.Width - e.X) < 8 And e.Y > 28 Then
                 Me.Cursor = Cursors.SizeWE
-            ElseIf (Me.Height - e.Y) < 8 Then
+            ElseIf (ClientSize.Height - e.Y) < 8 Then
                 Me.Cursor = Cursors.SizeNS
             Else
                 Me.Cursor = Cursors.Arrow
@@ -189,13 +192,16 @@ Public Class 플레이어_메인_폼
     ''' that follows will disagree.
     ''' </summary>
     Private Sub 플레이어_메인_폼_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown '<<폼_이동 마우스 클릭 눌림 1
-        If (Me.Width - e.X) < 8 And (Me.Height - e.Y) < 8 Then
+        ' Mono hands the form a disabled child's MouseDown in that child's coordinates: the cursor
+        ' gives the point in the form.
+        e = New MouseEventArgs(e.Button, e.Clicks, PointToClient(MousePosition).X, PointToClient(MousePosition).Y, e.Delta)
+        If (ClientSize.Width - e.X) < 8 And (ClientSize.Height - e.Y) < 8 Then
             눌림 = 2
             Me.Cursor = Cursors.SizeNWSE
-        ElseIf (Me.Width - e.X) < 8 And e.Y > 28 Then
+        ElseIf (ClientSize.Width - e.X) < 8 And e.Y > 28 Then
             눌림 = 3
             Me.Cursor = Cursors.SizeWE
-        ElseIf (Me.Height - e.Y) < 8 Then
+        ElseIf (ClientSize.Height - e.Y) < 8 Then
             눌림 = 4
             Me.Cursor = Cursors.SizeNS
         Else
@@ -231,7 +237,7 @@ Public Class 플레이어_메인_폼
         ElseIf 값 = 3 Then
             MinimumSize = New Size(메인폼위치(0).Width, 메인폼위치(0).Height)
             MaximumSize = New Size(1600, 800)
-            Me.Width = 폭
+            Me.Width = Math.Max(폭, MinimumSize.Width)
 
         End If
 
@@ -350,7 +356,14 @@ Public Class 플레이어_메인_폼
         C_제어폼.Left = 0
         C_제어폼.Top = 0
         C_제어폼.Width = 제어폼_패널.Width
-        C_제어폼.Height = 제어폼_패널.Height
+        ' Compact mode keeps the control form's height: Mono unmaps the panels that a squeeze leaves
+        ' with no height, and does not map them again when they grow back.
+        If 작업창_확대축소_버튼.Text = "-" Then C_제어폼.Height = 제어폼_패널.Height
+        ' Mono does not re-anchor hidden controls: the title-bar buttons keep the designer's
+        ' distances from the right edge.
+        작업창_종료_버튼.Left = ClientSize.Width - 92
+        작업창_최소화_버튼.Left = ClientSize.Width - 67
+        작업창_확대축소_버튼.Left = ClientSize.Width - 44
 
     End Sub
     Private Sub 제어폼_패널_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles 제어폼_패널.Paint
