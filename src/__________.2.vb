@@ -447,6 +447,8 @@ Public Class 플레이어_컨트롤_폼
             End If
         End If
 
+        ' The phone's resolution and the setting's touch strip are known here: the image window cuts as a run does.
+        Call 좌표해상도조절()
         Call 설정_리스트출력_루틴()
     End Sub
 

@@ -202,6 +202,28 @@ Public Class 미리보기이미지Tests
     End Sub
 
     <Test>
+    Public Sub 다른크기_폰에서_실행전_다시찍기는_실행이_찾는_곳을_자른다()
+        ' 800×480 script on 1200×720: 배율 1.5; 보라링 (660,240,90,90) from the right edge, 주황바 (300,360,200,60) from the centre.
+        Using 큰화면 As New Bitmap(1200, 720), 붓 As Graphics = Graphics.FromImage(큰화면)
+            붓.FillRectangle(Brushes.Magenta, 990, 360, 135, 135)
+            붓.FillRectangle(Brushes.Magenta, 450, 540, 300, 90)
+            큰화면.Save(폰화면, Imaging.ImageFormat.Png)
+        End Using
+        클릭(메인.작업창_종료_버튼)
+        Try
+            예제_USB연결()
+            For Each 이름 In {"보라링", "주황바"}
+                이미지고르기(이름, 20)
+                클릭(이미지창.이미지_다시찍기_버튼)
+                Assert.AreEqual(자홍, 점(프리뷰, 프리뷰.Width \ 2, 프리뷰.Height \ 2), 이름)
+            Next
+        Finally
+            File.WriteAllBytes(폰화면, 원래화면)
+            클릭(메인.작업창_종료_버튼)
+        End Try
+    End Sub
+
+    <Test>
     Public Sub 다시찍기_적용_저장은_새그림을_스크립에_넣고_그_그림만_바꾼다()
         화면칠하기(노드("시작버튼").XYWH, Color.Magenta)
         Dim 전줄 = File.ReadAllLines(스크립), 전 = C_스크립

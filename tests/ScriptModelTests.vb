@@ -271,6 +271,31 @@ Public Class 스크립모델Tests
     End Sub
 
     <Test>
+    Public Sub 채팅_스크립트도_끝까지_연결되고_채팅버튼은_브라우저와_옵션판을_바꾼다()
+        Dim 줄 = 예제줄()
+        줄(6) = "1"
+        줄(7) = "http://chat.example/방"
+        File.WriteAllLines(Path.Combine(스크립폴더, "채팅게임.ST1"), 줄)
+        Try
+            클릭(C_접속폼.스크립트재검색_라벨)
+            USB연결("채팅게임")
+            ' Title, options, then the setting's device line (설정_리스트출력_루틴) over "USB 연결 성공".
+            Assert.AreEqual("데모게임 For sysanex", 메인.Text)
+            Assert.IsTrue(C_컨트롤폼.설정_컨트롤_패널.Controls.Contains(C_스크립.컨트롤변수(2)))
+            StringAssert.EndsWith("(800×480)", 메인.상황_라벨.Text)
+            Assert.IsTrue(C_제어폼.채팅창_보기_버튼.Enabled)
+            클릭(C_제어폼.채팅창_보기_버튼)
+            Assert.IsTrue(C_플레이어_브라우저폼.Visible And Not C_컨트롤폼.Visible)
+            클릭(C_제어폼.채팅창_보기_버튼)
+            Assert.IsTrue(C_컨트롤폼.Visible And Not C_플레이어_브라우저폼.Visible)
+        Finally
+            File.Delete(Path.Combine(스크립폴더, "채팅게임.ST1"))
+            USB연결()
+            클릭(C_접속폼.스크립트재검색_라벨)
+        End Try
+    End Sub
+
+    <Test>
     Public Sub 값표시와_그림_옵션은_연결된_노드의_값과_그림을_보인다()
         USB연결()
         Dim 옵션 = C_스크립.컨트롤변수
