@@ -18,7 +18,7 @@ Public Class 플레이어_브라우저_폼
         Dim 스캔 As String = ""
         스크립_클래스_모듈.웹페이지생성2(3, 스캔)
         웹브라우저.DocumentText = 스캔
-        ' Under Mono the browser has no engine and Document is Nothing; DocumentText already holds the page.
+        ' Under Mono the browser has no engine and Document is Nothing: the connect goes on without it.
         If 웹브라우저.Document IsNot Nothing Then 웹브라우저.Document.Write(스캔)
         웹브라우저.Refresh()
 
