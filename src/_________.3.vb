@@ -336,8 +336,6 @@ Public Class 플레이어_접속_폼
                 If C_ADB.COM_EMUL_NO() = False Then ADB접속번호 = 35 : Exit Sub
                 If C_ADB.COM_RESOLUCTION(C_스크립.스크립스타일) = False Then ADB접속번호 = 35 : Exit Sub
 
-                My.Application.DoEvents()
-
                 Exit Sub
 
 
@@ -355,7 +353,6 @@ Public Class 플레이어_접속_폼
         If C_ADB.COM_USB_SEL_NAME(ADB선택목록텍스트) = False Then ADB접속번호 = 45 : Exit Sub
         If C_ADB.COM_EMUL_NO() = False Then ADB접속번호 = 45 : Exit Sub
         If C_ADB.COM_RESOLUCTION(C_스크립.스크립스타일) = False Then ADB접속번호 = 45 : Exit Sub
-        My.Application.DoEvents()
 
     End Sub
 

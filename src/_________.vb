@@ -31,14 +31,15 @@ Module 플레이어_기본모듈
     ''' <summary>
     ''' Waits Num milliseconds in 20 ms sleeps and runs DoEvents between them so the window keeps
     ''' repainting. Num is rounded by CInt, so 1500.6 waits about 1501 ms. The wait can run over by
-    ''' one sleep plus event handling.
+    ''' one sleep plus event handling. A worker thread only sleeps: under Mono its DoEvents would
+    ''' read the window thread's X connection, and the two could block each other for good.
     ''' </summary>
     Public Sub Delay2_밀리초(ByVal Num As Single)
         Dim Stime As Date = Now
         Dim sTime1 As Integer = CInt(Num) '3000 = 3초 
         Do While (Now - Stime).TotalMilliseconds <= sTime1
             Sleep(20)
-            My.Application.DoEvents()
+            If Not C_제어폼.InvokeRequired Then My.Application.DoEvents()
         Loop
     End Sub
 

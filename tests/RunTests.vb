@@ -228,6 +228,16 @@ Public Class 실행Tests
     End Sub
 
     <Test>
+    Public Sub LED의_일꾼은_창의_X연결을_읽지_않는다()
+        ' Mono's X driver gives each thread whose DoEvents reads the X connection a queue of its own.
+        Dim 큐들 = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("MessageQueues", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim 일꾼 As New Threading.Thread(Sub() GetType(ComponentModel.BackgroundWorker).GetMethod("OnDoWork", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C_제어폼.LED_백그라운드, {New ComponentModel.DoWorkEventArgs(Nothing)}))
+        일꾼.Start()
+        일꾼.Join()
+        Assert.IsFalse(큐들.ContainsKey(일꾼))
+    End Sub
+
+    <Test>
     Public Sub 실행중에_메인창을_닫으면_실행이_끝난다()
         스텝("가↔서브↔↔↔0.2", "나↔이동↔가↔↔0.2")
         클릭(C_제어폼.오토시작_버튼)
