@@ -38,6 +38,25 @@ Public Class 스크립모델Tests
         Return File.ReadAllLines(예제)
     End Function
 
+    ''' <summary>
+    ''' Connects a copy of the example named 이름 whose lines 바꾸기 changed, runs 확인, then goes back
+    ''' to the example and drops the copy.
+    ''' </summary>
+    Private Sub 바꾼_스크립트로(ByVal 이름 As String, ByVal 바꾸기 As Action(Of String()), ByVal 확인 As Action)
+        Dim 줄 = 예제줄()
+        바꾸기(줄)
+        File.WriteAllLines(Path.Combine(스크립폴더, 이름 & ".ST1"), 줄)
+        Try
+            클릭(C_접속폼.스크립트재검색_라벨)
+            USB연결(이름)
+            확인()
+        Finally
+            File.Delete(Path.Combine(스크립폴더, 이름 & ".ST1"))
+            USB연결()
+            클릭(C_접속폼.스크립트재검색_라벨)
+        End Try
+    End Sub
+
     ' ---- jobs, through the program's forms ----
 
     <Test>
@@ -109,19 +128,9 @@ Public Class 스크립모델Tests
 
     <Test>
     Public Sub 해상도가_다른_스크립트로_연결하면_두_해상도를_알린다()
-        Dim 줄 = 예제줄()
-        줄(2) = "1280,720"
-        File.WriteAllLines(Path.Combine(스크립폴더, "큰화면.ST1"), 줄)
-        Try
-            클릭(C_접속폼.스크립트재검색_라벨)
-            메시지들.Clear()
-            USB연결("큰화면")
-            Assert.IsTrue(대기(Function() 메시지들.Any(Function(m) m.Contains("1280×720") And m.Contains("800×480"))), String.Join("|", 메시지들))
-        Finally
-            File.Delete(Path.Combine(스크립폴더, "큰화면.ST1"))
-            USB연결()
-            클릭(C_접속폼.스크립트재검색_라벨)
-        End Try
+        메시지들.Clear()
+        바꾼_스크립트로("큰화면", Sub(줄) 줄(2) = "1280,720",
+            Sub() Assert.IsTrue(대기(Function() 메시지들.Any(Function(m) m.Contains("1280×720") And m.Contains("800×480"))), String.Join("|", 메시지들)))
     End Sub
 
     <Test>
@@ -272,27 +281,22 @@ Public Class 스크립모델Tests
 
     <Test>
     Public Sub 채팅_스크립트도_끝까지_연결되고_채팅버튼은_브라우저와_옵션판을_바꾼다()
-        Dim 줄 = 예제줄()
-        줄(6) = "1"
-        줄(7) = "http://chat.example/방"
-        File.WriteAllLines(Path.Combine(스크립폴더, "채팅게임.ST1"), 줄)
-        Try
-            클릭(C_접속폼.스크립트재검색_라벨)
-            USB연결("채팅게임")
-            ' Title, options, then the setting's device line (설정_리스트출력_루틴) over "USB 연결 성공".
-            Assert.AreEqual("데모게임 For sysanex", 메인.Text)
-            Assert.IsTrue(C_컨트롤폼.설정_컨트롤_패널.Controls.Contains(C_스크립.컨트롤변수(2)))
-            StringAssert.EndsWith("(800×480)", 메인.상황_라벨.Text)
-            Assert.IsTrue(C_제어폼.채팅창_보기_버튼.Enabled)
-            클릭(C_제어폼.채팅창_보기_버튼)
-            Assert.IsTrue(C_플레이어_브라우저폼.Visible And Not C_컨트롤폼.Visible)
-            클릭(C_제어폼.채팅창_보기_버튼)
-            Assert.IsTrue(C_컨트롤폼.Visible And Not C_플레이어_브라우저폼.Visible)
-        Finally
-            File.Delete(Path.Combine(스크립폴더, "채팅게임.ST1"))
-            USB연결()
-            클릭(C_접속폼.스크립트재검색_라벨)
-        End Try
+        바꾼_스크립트로("채팅게임",
+            Sub(줄)
+                줄(6) = "1"
+                줄(7) = "http://chat.example/방"
+            End Sub,
+            Sub()
+                ' Title, options, then the setting's device line (설정_리스트출력_루틴) over "USB 연결 성공".
+                Assert.AreEqual("데모게임 For sysanex", 메인.Text)
+                Assert.IsTrue(C_컨트롤폼.설정_컨트롤_패널.Controls.Contains(C_스크립.컨트롤변수(2)))
+                StringAssert.EndsWith("(800×480)", 메인.상황_라벨.Text)
+                Assert.IsTrue(C_제어폼.채팅창_보기_버튼.Enabled)
+                클릭(C_제어폼.채팅창_보기_버튼)
+                Assert.IsTrue(C_플레이어_브라우저폼.Visible And Not C_컨트롤폼.Visible)
+                클릭(C_제어폼.채팅창_보기_버튼)
+                Assert.IsTrue(C_컨트롤폼.Visible And Not C_플레이어_브라우저폼.Visible)
+            End Sub)
     End Sub
 
     <Test>
