@@ -35,8 +35,8 @@ Public Class 플레이어_미리보기_폼
     End Sub
 
     Private Sub 좌표설정_폼_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is refused while 사진로딩완료 is 0. It becomes 1 only after a screenshot has been
-        ' fetched and shown, so a failed fetch leaves it at 0.
+        ' Closing is refused while 사진로딩완료 is 0, that is until the fetch that 셋_뉴폼로드 starts
+        ' has ended, whether it brought a screenshot or not.
         If 사진로딩완료 = 0 Then
             e.Cancel = True
         End If
@@ -74,8 +74,9 @@ Public Class 플레이어_미리보기_폼
     Private Sub 미리보기용_백그라운드_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles 미리보기용_백그라운드.RunWorkerCompleted
         Select Case ADB구분
             Case 1 '이미지
-                ' On a failed fetch the old image and scales are kept and 사진로딩완료 stays 0.
+                ' On a failed fetch the old image and scales are kept; the fetch has still ended.
                 If Not ADB리턴 Then
+                    사진로딩완료 = 1
                     My.Application.DoEvents()
                     Exit Sub
                 End If
@@ -96,7 +97,8 @@ Public Class 플레이어_미리보기_폼
 
     Private Sub 이미지회전_버튼_MouseClick(sender As Object, e As MouseEventArgs) Handles 이미지회전_버튼.MouseClick
         ' Tag alternates between "0" and "90", and the second click rotates 270 degrees to restore
-        ' the original orientation.
+        ' the original orientation. Width and height swap, so the scales follow them.
+        If 비트맵 Is Nothing Then Exit Sub
         If 이미지회전_버튼.Tag = "0" Then
             비트맵.RotateFlip(RotateFlipType.Rotate90FlipNone)
             이미지회전_버튼.Tag = "90"
@@ -105,6 +107,9 @@ Public Class 플레이어_미리보기_폼
             비트맵.RotateFlip(RotateFlipType.Rotate270FlipNone)
         End If
         미리보기_창.Image = 비트맵
+        스케일X = 비트맵.Width / (미리보기_창.Width - 1)
+        스케일Y = 비트맵.Height / (미리보기_창.Height - 1)
+        터치조절()
         미리보기_창.Refresh()
     End Sub
 
@@ -237,7 +242,8 @@ Public Class 플레이어_미리보기_폼
 
     Private Sub 일대일보기버튼_Click(sender As Object, e As EventArgs) Handles 일대일_이미지보기_버튼.Click
         ' 스트1 is the main form's size minus the box's size. Adding it to the bitmap size makes the
-        ' box show the image 1:1.
+        ' box show the image 1:1. Before the first screenshot there is nothing to show.
+        If 비트맵 Is Nothing Then Exit Sub
         Dim 스트1 As Point = New Point(플레이어_메인_폼.Width - 미리보기_창.Width, 플레이어_메인_폼.Height - 미리보기_창.Height)
         플레이어_메인_폼.Size = New Point(비트맵.Width + 스트1.X, 비트맵.Height + 스트1.Y)
         스케일X = 1.0
@@ -296,6 +302,7 @@ Public Class 플레이어_미리보기_폼
                 미리보기_창.Image.Save(대화창.FileName, System.Drawing.Imaging.ImageFormat.Png)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class

@@ -10,6 +10,7 @@ Public Class 플레이어_이미지_폼
     Dim 이미지목록_정보 As New List(Of String)
     Dim 노드높이 As Integer = 0
     Dim 선택이미지번호 As Integer = 0
+    Dim 목록글꼴 As New Font("돋움", 9)
 
 #End Region
 #Region "S1 셋 함수"
@@ -265,7 +266,7 @@ Public Class 플레이어_이미지_폼
                 ' right.
                 e.Graphics.DrawRectangle(Pens.DarkSlateBlue, 이미지목록_탑(0).Left, 이미지목록_탑(0).Top - 스크롤바_수직_컨트롤.Value, 140, 이미지목록_탑(0).Height)
 
-                e.Graphics.DrawString(이미지목록_정보(0), New Font("돋움", 9), Brushes.DarkSlateGray, New Point(150, 이미지목록_탑(0).Top - 스크롤바_수직_컨트롤.Value + 5))
+                e.Graphics.DrawString(이미지목록_정보(0), 목록글꼴, Brushes.DarkSlateGray, New Point(150, 이미지목록_탑(0).Top - 스크롤바_수직_컨트롤.Value + 5))
 
             Catch ex As Exception
                 Debug.Print(ex.ToString)
@@ -273,8 +274,8 @@ Public Class 플레이어_이미지_폼
             ' 에레가 나더라도...
             Try
                 If 이미지목록_탑.Count = 1 Then
-                    '1개만 있다면, 빠져나간다
-                    Exit Sub
+                    '1개만 있다면, 선택 테두리로 넘어간다
+                    Exit Try
                 Else
                     For i As Integer = 1 To 이미지목록_탑.Count - 1
                         Dim 서브노드 As New 트리뷰_모듈.L_TREENode
@@ -288,7 +289,7 @@ Public Class 플레이어_이미지_폼
                         e.Graphics.DrawRectangle(Pens.DarkSlateBlue, 이미지목록_탑(i).Left, 이미지목록_탑(i).Top - 스크롤바_수직_컨트롤.Value, 이미지목록_탑(i).Width, 이미지목록_탑(i).Height)
                         e.Graphics.DrawRectangle(Pens.DarkSlateBlue, 이미지목록_탑(i).Left, 이미지목록_탑(i).Top - 스크롤바_수직_컨트롤.Value, 120, 이미지목록_탑(i).Height)
 
-                        e.Graphics.DrawString(이미지목록_정보(i), New Font("돋움", 9), Brushes.DarkSlateGray, New Point(150, 이미지목록_탑(i).Top - 스크롤바_수직_컨트롤.Value + 5))
+                        e.Graphics.DrawString(이미지목록_정보(i), 목록글꼴, Brushes.DarkSlateGray, New Point(150, 이미지목록_탑(i).Top - 스크롤바_수직_컨트롤.Value + 5))
 
                     Next
                 End If
@@ -345,7 +346,7 @@ Public Class 플레이어_이미지_폼
 
     End Sub
     Private Sub 이미지_다시찍기_버튼_Click(sender As Object, e As EventArgs) Handles 이미지_다시찍기_버튼.Click
-        Dim 비트맵 As New Bitmap(200, 200)
+        Dim 비트맵 As Bitmap
         Dim 노드 As New 트리뷰_모듈.L_TREENode
 
         노드 = C_스크립.이미지변수.Nodes(이미지_목록_콤보.SelectedItem)
@@ -375,6 +376,7 @@ Public Class 플레이어_이미지_폼
 
 
             셋_이미지_지정루틴(비트맵.Clone)
+            비트맵.Dispose()
 
 
             픽쳐박스.Refresh()

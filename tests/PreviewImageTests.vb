@@ -116,6 +116,11 @@ Public Class 미리보기이미지Tests
         화면칠하기(New Rectangle(0, 0, 800, 480), Color.Magenta)
         미리보기(폼.이미지미리보기_버튼)
         Assert.AreEqual(자홍, 점(창.Image, 700, 285))
+        ' A fetch that fails still ends the wait: the preview closes again.
+        File.Delete(폰화면)
+        클릭(폼.이미지미리보기_버튼)
+        Assert.IsTrue(대기(Function() Not 폼.미리보기용_백그라운드.IsBusy, 10000))
+        Assert.IsFalse(닫기거절())
     End Sub
 
     <Test>
@@ -176,6 +181,10 @@ Public Class 미리보기이미지Tests
         클릭(폼.이미지회전_버튼)
         Assert.AreEqual(New Size(480, 800), 창.Image.Size)
         Assert.AreEqual(링, 점(창.Image, 479 - 285, 700))
+        Dim 끝 As New Point(창.Width - 1, 창.Height - 1)
+        마우스("OnMouseDown", MouseButtons.Left, 끝)
+        마우스("OnMouseUp", MouseButtons.Left, 끝)
+        Assert.AreEqual(Int(끝.X * CSng(480 / 끝.X)) & " | " & Int(끝.Y * CSng(800 / 끝.Y)), 폼.좌표표시_라벨.Text)
         클릭(폼.이미지회전_버튼)
         Assert.AreEqual(링, 점(창.Image, 700, 285))
         클릭(폼.일대일_이미지보기_버튼)
@@ -183,6 +192,11 @@ Public Class 미리보기이미지Tests
         클릭(폼.미리보기_닫기_버튼)
         Assert.IsFalse(폼.Visible)
         Assert.IsTrue(C_컨트롤폼.Visible)
+        ' Before any screenshot both buttons have nothing to work on.
+        Using 새폼 As New 플레이어_미리보기_폼
+            클릭(새폼.이미지회전_버튼)
+            클릭(새폼.일대일_이미지보기_버튼)
+        End Using
     End Sub
 
     <Test>
