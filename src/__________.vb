@@ -362,14 +362,14 @@ Public Class 플레이어_이미지_폼
 
         Dim 스크린영역 As Rectangle = New Rectangle(노드.XYWH.X, 노드.XYWH.Y, 노드.XYWH.Width, 노드.XYWH.Height)
 
-        ' A zero-size area has nothing to capture; the preview and the apply button are left as
-        ' they are.
+        ' A zero-size area has nothing to capture, nor a phone that gives no screenshot; the
+        ' preview and the apply button are left as they are.
         If Not (스크린영역.Width = 0 Or 스크린영역.Height = 0) Then
 
 
             Dim 소스영역 As Rectangle = C_스크립.셋_스케일렉트(스크린영역, 노드.XYDEF2)
-            C_ADB.COM_RAW("SET\" & C_선택셋팅파일명 & "." & C_스크립.게임이니셜 & "P",
-                       소스영역, "")
+            If Not C_ADB.COM_RAW("SET\" & C_선택셋팅파일명 & "." & C_스크립.게임이니셜 & "P",
+                       소스영역, "") Then Exit Sub
 
             비트맵 = C_ADB.RAW2IMG("SET\" & C_선택셋팅파일명 & "." & C_스크립.게임이니셜 & "P",
                                          소스영역, 스크린영역)

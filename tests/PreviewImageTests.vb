@@ -268,5 +268,9 @@ Public Class 미리보기이미지Tests
                 Next
             Next
         Next
+        ' A phone that gives no screenshot leaves nothing to apply, not the last screenshot.
+        File.Delete(폰화면)
+        클릭(이미지창.이미지_다시찍기_버튼)
+        Assert.IsFalse(이미지창.이미지_적용_버튼.Enabled)
     End Sub
 End Class
