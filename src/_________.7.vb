@@ -119,8 +119,8 @@ Partial Public Class 플레이어_제어_폼
 
         If Directory.Exists(My.Application.Info.DirectoryPath & "\SET") = False Then Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\SET")
         Dim files() As String = Directory.GetFiles(My.Application.Info.DirectoryPath & "\SET\", "*." & C_창이름 & "S")
-        ' This holds at most 51 dates, one per file.
-        Dim localdate() As String = New String(50) {}
+        ' This holds one date per file.
+        Dim localdate() As String = New String(files.Length - 1) {}
         Try
 
             For A = 0 To files.Length - 1
@@ -193,7 +193,7 @@ Partial Public Class 플레이어_제어_폼
         End If
 
         셋팅_선택_콤보.Items.Add("다중설정사용")
-        localdate = New String(50) {}
+        localdate = New String(files.Length - 1) {}
 
         For A = 0 To files.Length - 1
             localdate(A) = File.GetCreationTime(files(A)).ToShortDateString
@@ -220,7 +220,8 @@ Partial Public Class 플레이어_제어_폼
         Next
 
         ' When Au is 2 and a third command-line argument exists, it picks the setting by name in
-        ' lower case. Otherwise the saved index is used, with the default as fallback.
+        ' lower case. Otherwise the saved index is used while it is still within the list, with the
+        ' default as fallback.
         If Au = 2 And My.Application.CommandLineArgs.Count > 2 Then
 
             Try
@@ -235,7 +236,8 @@ Partial Public Class 플레이어_제어_폼
             Au = -1
 
 
-            셋팅_선택_콤보.SelectedIndex = CInt(Val(레지아이피_가져오기(2)))
+            Dim 저장번호 As Integer = CInt(Val(레지아이피_가져오기(2)))
+            If 저장번호 < 셋팅_선택_콤보.Items.Count Then 셋팅_선택_콤보.SelectedIndex = 저장번호
             If 셋팅_선택_콤보.SelectedIndex = -1 Then 셋팅_선택_콤보.SelectedItem = "기본설정"
 
         End If

@@ -234,6 +234,29 @@ Public Class 스크립모델Tests
     End Sub
 
     <Test>
+    Public Sub 설정이_51개를_넘거나_저장된_번호가_목록_밖이어도_목록을_읽는다()
+        USB연결()
+        설정지우기()
+        For i = 1 To 55 : File.WriteAllText(Path.Combine(설정폴더, "설정" & i & ".DMS"), "") : Next
+        Dim 콤보 = C_제어폼.셋팅_선택_콤보
+        Try
+            C_제어폼.셋팅파일리스트_검색_루틴()
+            Assert.AreEqual(56, 콤보.Items.Count)
+            콤보.SelectedIndex = 50
+            클릭(C_제어폼.셋팅_추가_버튼)
+            C_제어폼.셋팅_추가_이름_라벨.Text = "기본설정"
+            클릭(C_제어폼.셋팅_확인_버튼)
+            Assert.AreEqual(56, C_제어폼.셋팅_선택_리스트뷰.Items.Count)
+            For i = 1 To 55 : File.Delete(Path.Combine(설정폴더, "설정" & i & ".DMS")) : Next
+            C_제어폼.셋팅파일리스트_검색_루틴()
+            Assert.AreEqual("기본설정", 콤보.SelectedItem)
+        Finally
+            설정지우기()
+            C_제어폼.셋팅파일리스트_검색_루틴()
+        End Try
+    End Sub
+
+    <Test>
     Public Sub 속도와_인식률_버튼은_범위_안에서_그림과_값을_바꾼다()
         C_제어폼.스피드_조정_루틴(-9)
         C_제어폼.인식률_조정_루틴(-99)
