@@ -131,7 +131,7 @@ Partial Public Class 플레이어_제어_폼
     Private Sub 셋팅_확인_버튼_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles 셋팅_확인_버튼.MouseClick
         If 셋팅_추가_이름_라벨.Text <> "" Then
             If System.IO.Directory.Exists(My.Application.Info.DirectoryPath & "\SET") = False Then
-                System.IO.Directory.CreateDirectory("SET")
+                System.IO.Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\SET")
             End If
             Dim Ar1()
             Ar1 = System.IO.Directory.GetFiles(My.Application.Info.DirectoryPath & "\SET\", 셋팅_추가_이름_라벨.Text & "." & C_창이름 & "S")
@@ -153,7 +153,7 @@ Partial Public Class 플레이어_제어_폼
         If (e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Return) Then
             If 셋팅_추가_이름_라벨.Text <> "" Then
                 If System.IO.Directory.Exists(My.Application.Info.DirectoryPath & "\SET") = False Then
-                    System.IO.Directory.CreateDirectory("SET")
+                    System.IO.Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\SET")
                 End If
                 Dim Ar1()
                 Ar1 = System.IO.Directory.GetFiles(My.Application.Info.DirectoryPath & "\SET\", 셋팅_추가_이름_라벨.Text & "." & C_창이름 & "S")

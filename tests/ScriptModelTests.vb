@@ -257,6 +257,26 @@ Public Class 스크립모델Tests
     End Sub
 
     <Test>
+    Public Sub 작업폴더가_달라도_없는_SET_폴더를_프로그램_폴더에_만들고_설정을_추가한다()
+        USB연결()
+        Dim 작업폴더 As String = Environment.CurrentDirectory
+        Try
+            Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "다른작업폴더")).FullName
+            For Each 이름 In {"가", "나"}
+                클릭(C_제어폼.셋팅_추가_버튼)
+                C_제어폼.셋팅_추가_이름_라벨.Text = 이름
+                Directory.Delete(설정폴더, True)
+                If 이름 = "가" Then 클릭(C_제어폼.셋팅_확인_버튼) Else 키(C_제어폼.셋팅_추가_이름_라벨, Keys.Enter)
+                Assert.IsTrue(File.Exists(Path.Combine(설정폴더, 이름 & ".DMS")))
+            Next
+        Finally
+            Environment.CurrentDirectory = 작업폴더
+            설정지우기()
+            C_제어폼.셋팅파일리스트_검색_루틴()
+        End Try
+    End Sub
+
+    <Test>
     Public Sub 속도와_인식률_버튼은_범위_안에서_그림과_값을_바꾼다()
         C_제어폼.스피드_조정_루틴(-9)
         C_제어폼.인식률_조정_루틴(-99)
