@@ -12,11 +12,13 @@ Partial Public Class 플레이어_제어_폼
             ' The hover outline is drawn only on the repaint right after MouseEnter. Any later
             ' repaint shows a plain button until the mouse enters again.
             sender.Tag = 0
-            Dim blackpen As New Pen(Brushes.Gray, 1)
-            e.Graphics.DrawEllipse(blackpen, 0, 0, sender.Width - 1, sender.Height - 1)
+            Using blackpen As New Pen(Brushes.Gray, 1)
+                e.Graphics.DrawEllipse(blackpen, 0, 0, sender.Width - 1, sender.Height - 1)
+            End Using
         ElseIf sender.Tag = 2 Then
-            Dim semiTransBrush As New SolidBrush(Color.FromArgb(180, 255, 255, 255))
-            e.Graphics.FillEllipse(semiTransBrush, 0, 0, sender.Width - 1, sender.Height - 1)
+            Using semiTransBrush As New SolidBrush(Color.FromArgb(180, 255, 255, 255))
+                e.Graphics.FillEllipse(semiTransBrush, 0, 0, sender.Width - 1, sender.Height - 1)
+            End Using
             ' The icon is centred with integer division. Example: button 24 wide, icon 16 gives an
             ' offset of 4.
             e.Graphics.DrawImage(sender.image, (sender.width - sender.image.width) \ 2, (sender.height - sender.image.height) \ 2, sender.image.width, sender.image.height)
@@ -54,11 +56,13 @@ Partial Public Class 플레이어_제어_폼
         Handles 오토시작_버튼.Paint
         If sender.Tag = 1 Then
             sender.Tag = 0
-            Dim blackpen As New Pen(Brushes.Gray, 1)
-            e.Graphics.DrawRectangle(blackpen, 0, 0, sender.Width - 1, sender.Height - 1)
+            Using blackpen As New Pen(Brushes.Gray, 1)
+                e.Graphics.DrawRectangle(blackpen, 0, 0, sender.Width - 1, sender.Height - 1)
+            End Using
         ElseIf sender.Tag = 2 Then
-            Dim semiTransBrush As New SolidBrush(Color.FromArgb(180, 255, 255, 255))
-            e.Graphics.FillRectangle(semiTransBrush, 0, 0, sender.Width - 1, sender.Height - 1)
+            Using semiTransBrush As New SolidBrush(Color.FromArgb(180, 255, 255, 255))
+                e.Graphics.FillRectangle(semiTransBrush, 0, 0, sender.Width - 1, sender.Height - 1)
+            End Using
             e.Graphics.DrawImage(sender.image, 3, 4, 16, 16)
             ' After the pressed look is drawn, Tag drops to 1, so the next repaint draws the hover
             ' outline.
@@ -83,7 +87,7 @@ Partial Public Class 플레이어_제어_폼
     End Sub
 
 
-    Private Sub 셋팅_시작_버튼1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles 오토시작_버튼.MouseDown
+    Private Sub 셋팅_시작_버튼1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles 오토시작_버튼.MouseUp
         sender.Tag = 0
         sender.Refresh()
     End Sub
