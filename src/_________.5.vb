@@ -58,7 +58,7 @@ Partial Public Class 플레이어_제어_폼
         Else
             e.Graphics.DrawImage(메인_픽쳐박스.BackgroundImage, New Rectangle(0, 0, sz, sz), New Rectangle(0, 0, sz, sz), GraphicsUnit.Pixel)
             e.Graphics.DrawImage(메인_픽쳐박스.BackgroundImage, New Rectangle(sz, 0, Me.Width - sz - sz, sz), New Rectangle(sz, 0, sz, sz), GraphicsUnit.Pixel)
-            e.Graphics.DrawImage(메인_픽쳐박스.BackgroundImage, New Rectangle(Me.Width - sz, 0, sz, sz), New Rectangle(메인_픽쳐박스.Image.Width - sz, 0, sz, sz), GraphicsUnit.Pixel)
+            e.Graphics.DrawImage(메인_픽쳐박스.BackgroundImage, New Rectangle(Me.Width - sz, 0, sz, sz), New Rectangle(메인_픽쳐박스.BackgroundImage.Width - sz, 0, sz, sz), GraphicsUnit.Pixel)
 
         End If
 
