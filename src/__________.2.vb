@@ -122,6 +122,10 @@ Public Class 플레이어_컨트롤_폼
 
     End Sub
     Private Sub 스크립트_데이터_불러오기()
+        ' The old set's option controls are released before a new set replaces them.
+        For Each 옛컨트롤 In C_스크립.컨트롤변수
+            옛컨트롤.Dispose()
+        Next
         C_스크립 = New C_MACRO_SET
         ' A failed load replaces any partly filled set with an empty one.
         If C_스크립.스크립_불러오기_루틴(C_실행경로 & "\SCRIPT\" & C_접속폼.스크립트이름_콤보.SelectedItem & ".ST1") = False Then
