@@ -114,7 +114,7 @@ Partial Public Class 플레이어_제어_폼
                     End If
                     셋팅파일리스트_검색_루틴()
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
                 End Try
                 ' If the list no longer has a selection, fall back to "기본설정", load it and rescan.
                 ' If it is still not listed, select it by name.

@@ -16,9 +16,9 @@ Partial Public Class 플레이어_제어_폼
         Try
             For 카운트 As Integer = 0 To 셋팅_선택_리스트뷰.Items.Count - 1
 
-                ' The year is read from the first four characters of the short date string.
+                ' The year is kept from the file's creation date.
                 Dim 년도, 월 As Integer
-                년도 = Val(Mid(IO.File.GetCreationTime(My.Application.Info.DirectoryPath & "\SET\" & 셋팅_선택_리스트뷰.Items(카운트).SubItems(1).Text & "." & C_창이름 & "S").ToShortDateString, 1, 4))
+                년도 = IO.File.GetCreationTime(My.Application.Info.DirectoryPath & "\SET\" & 셋팅_선택_리스트뷰.Items(카운트).SubItems(1).Text & "." & C_창이름 & "S").Year
                 If 셋팅_선택_리스트뷰.Items(카운트).Checked Then
                     월 = 1
                 Else
