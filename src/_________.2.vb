@@ -1,4 +1,4 @@
-Imports System.Runtime.InteropServices
+﻿Imports System.Runtime.InteropServices
 Imports System.ComponentModel
 Imports System.Runtime.CompilerServices
 
@@ -32,10 +32,9 @@ Public Class 플레이어_메인_폼
     Private Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub 플레이어_메인_폼_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' The running flag is cleared before the question, so it stays 0 even when the user
-        ' answers No.
-        C_플레이어_실행폼.C_작동중 = 0
+        ' The running flag is cleared only on Yes, so a run goes on when the user answers No.
         If MsgBox(C_창타이틀 + "를 종료하시겠습니까", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            C_플레이어_실행폼.C_작동중 = 0
             C_제어폼.Dispose()
             C_스크립_로그_폼.Dispose()
             C_플레이어_이미지폼.Dispose()

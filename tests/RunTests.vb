@@ -238,15 +238,14 @@ Public Class 실행Tests
     End Sub
 
     <Test>
-    Public Sub 실행중에_메인창을_닫으면_실행이_끝난다()
+    Public Sub 실행중에_메인창_닫기에_아니오로_답하면_실행이_계속된다()
         스텝("가↔서브↔↔↔0.2", "나↔이동↔가↔↔0.2")
         클릭(C_제어폼.오토시작_버튼)
         쉬기(300)
         응답 = DialogResult.No
         메인.Close()
-        Assert.IsTrue(대기(Function() Not C_플레이어_실행폼.액션용_주_백그라운드.IsBusy, 3000))
+        Assert.IsFalse(대기(Function() Not C_플레이어_실행폼.액션용_주_백그라운드.IsBusy, 1000))
         Assert.IsTrue(메인.Visible)
-        Assert.AreEqual("대기..", C_제어폼.자동루틴_상황_라벨.Text)
     End Sub
 
     <Test>
