@@ -140,8 +140,7 @@ Public Class 플레이어_접속_폼
     Private Sub 기본폰포트_버튼_MouseClick(sender As Object, e As MouseEventArgs) Handles 기본폰포트_버튼.MouseClick
 
         ' Job 2 opens the TCP port on the device whose address is in the box.
-        ADB접속번호 = 2
-        접속용_백그라운드_스타트_루틴()
+        접속용_백그라운드_스타트_루틴(2)
 
     End Sub
 
@@ -245,18 +244,15 @@ Public Class 플레이어_접속_폼
 
         If 메세지_패널.Tag = 1 Then
             My.Application.DoEvents()
-            ADB접속번호 = 1
-            접속용_백그라운드_스타트_루틴()
+            접속용_백그라운드_스타트_루틴(1)
 
         ElseIf 메세지_패널.Tag = 2 Then
             My.Application.DoEvents()
-            ADB접속번호 = 3
-            접속용_백그라운드_스타트_루틴()
+            접속용_백그라운드_스타트_루틴(3)
 
         ElseIf 메세지_패널.Tag = 3 Then
             My.Application.DoEvents()
-            ADB접속번호 = 4
-            접속용_백그라운드_스타트_루틴()
+            접속용_백그라운드_스타트_루틴(4)
 
         End If
 
@@ -268,8 +264,7 @@ Public Class 플레이어_접속_폼
     Private Sub 백그라운드_시작시연결_루틴()
 
         플레이어_메인_폼.상황_라벨.Text = ""
-        ADB접속번호 = 1
-        접속용_백그라운드_스타트_루틴()
+        접속용_백그라운드_스타트_루틴(1)
 
     End Sub
 
@@ -295,13 +290,15 @@ Public Class 플레이어_접속_폼
         메세지_패널.Visible = True
     End Sub
 
-    Public Sub 접속용_백그라운드_스타트_루틴()
+    Public Sub 접속용_백그라운드_스타트_루틴(ByVal 번호 As Integer)
 
         ' RunWorkerAsync throws while the worker is busy, so this waits for the running job to end
-        ' first.
+        ' first. The job code is set only after the wait, so a running job still reads its own code
+        ' when it completes.
         Do While 접속용_백그라운드.IsBusy = True
             Delay2_밀리초(100)
         Loop
+        ADB접속번호 = 번호
         접속용_백그라운드.RunWorkerAsync()
 
     End Sub

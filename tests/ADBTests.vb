@@ -142,6 +142,20 @@ Public Class ADBTests
     End Sub
 
     <Test>
+    Public Sub 기기검색이_끝나기_전에_누른_포트열기는_검색을_마친_뒤에_한다()
+        C_접속폼.디바이스_리스트_뷰.Rows(0).Selected = True
+        폰_추가("PHONE02", "SDX-900")
+        클릭(C_접속폼.기본폰연결_라벨)
+        클릭(C_접속폼.메세지_오케이_버튼)
+        ' The search ends while the window is busy; the click comes before the window hears of it.
+        Threading.Thread.Sleep(500)
+        클릭(C_접속폼.기본폰포트_버튼)
+        작업_대기()
+        Assert.AreEqual(2, C_접속폼.디바이스_리스트_뷰.RowCount)
+        StringAssert.Contains("tcpip 5555", File.ReadAllText(Path.Combine(기기폴더, "EMU0001", "input.log")))
+    End Sub
+
+    <Test>
     Public Sub 주소는_레지스트리에_남아_다음_시작에_나오고_엔터는_와이파이연결을_시작한다()
         C_접속폼.와이파이주소_라벨.Text = "192.0.2.10"
         키(C_접속폼.와이파이주소_라벨, Keys.D0)
