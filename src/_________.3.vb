@@ -90,10 +90,10 @@ Public Class 플레이어_접속_폼
                     If 선택대기시간 > 100 Then Au = -1 : Exit Sub
                 Loop
 
-                ' The selection changes only if a list entry equals the lowercased argument
-                ' exactly, so the check below compares without regard to case.
+                ' The entry that equals the argument without regard to case, as Windows file names
+                ' do, is selected; with none, the selection stays and the check below fails.
                 Try
-                    스크립트이름_콤보.SelectedItem = My.Application.CommandLineArgs(0).ToLower
+                    스크립트이름_콤보.SelectedItem = 스크립트이름_콤보.Items(스크립트이름_콤보.FindStringExact(My.Application.CommandLineArgs(0)))
                 Catch ex As Exception
 
                 End Try
