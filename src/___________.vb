@@ -17,9 +17,9 @@ Public Class 플레이어_브라우저_폼
         Me.Hide()
         Dim 스캔 As String = ""
         스크립_클래스_모듈.웹페이지생성2(3, 스캔)
+        ' DocumentText loads the page into a new document once the browser is ready; until then
+        ' Document is Nothing or the old page, so nothing is written into it here.
         웹브라우저.DocumentText = 스캔
-        ' Under Mono the browser has no engine and Document is Nothing: the connect goes on without it.
-        If 웹브라우저.Document IsNot Nothing Then 웹브라우저.Document.Write(스캔)
         웹브라우저.Refresh()
 
     End Sub
