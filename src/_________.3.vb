@@ -8,10 +8,11 @@ Public Class 플레이어_접속_폼
     Dim 기기검색완료 As Integer =0
 #Region "폼종료"
     ''' <summary>
-    ''' Closing only hides the form, so the form and its worker survive for the next time it is
-    ''' shown.
+    ''' A user's close only hides the form, so the form and its worker survive for the next time
+    ''' it is shown; a logoff or application exit is let through.
     ''' </summary>
     Private Sub 접속_폼_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         Me.Hide()
         e.Cancel = True
     End Sub
@@ -488,10 +489,12 @@ Public Class 플레이어_접속_폼
         와이파이주소_라벨.Focus()
         If File.Exists(My.Application.Info.DirectoryPath & "\SCRIPT\" & C_접속폼.스크립트이름_콤보.SelectedItem & "_MAIN.PNG") = True Then
             Try
-                Dim 스크립트이미지 As System.IO.FileStream = New System.IO.FileStream(My.Application.Info.DirectoryPath & "\SCRIPT\" & C_접속폼.스크립트이름_콤보.SelectedItem & "_MAIN.PNG", System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                Dim MyImage As Image = System.Drawing.Image.FromStream(스크립트이미지)
-                스크립트이미지.Close()
-                플레이어_메인_폼.플레이어_폼_배경색_바탕.Image = CType(MyImage.Clone, Image)
+                Using 스크립트이미지 As System.IO.FileStream = New System.IO.FileStream(My.Application.Info.DirectoryPath & "\SCRIPT\" & C_접속폼.스크립트이름_콤보.SelectedItem & "_MAIN.PNG", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    Dim MyImage As Image = System.Drawing.Image.FromStream(스크립트이미지)
+                    스크립트이미지.Close()
+                    플레이어_메인_폼.플레이어_폼_배경색_바탕.Image = CType(MyImage.Clone, Image)
+                    MyImage.Dispose()
+                End Using
 
 
             Catch ex As Exception

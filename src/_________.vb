@@ -136,6 +136,7 @@ Module 플레이어_기본모듈
                 End If
                 레지키.SetValue(C_창이름 & "_SET", 아이피)
             End If
+            레지키.Close()
         Catch ex As Exception
 
         End Try
@@ -150,6 +151,7 @@ Module 플레이어_기본모듈
             Try
                 레지키 = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Ixtedex\" & C_창이름 & "_IP", True)
                 레지아이피_가져오기 = CStr(레지키.GetValue(C_창이름 & "_lP"))
+                레지키.Close()
             Catch ex As Exception
                 레지아이피_가져오기 = ""
             End Try
@@ -157,6 +159,7 @@ Module 플레이어_기본모듈
             Try
                 레지키 = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Ixtedex\" & C_창이름 & "_SET", True)
                 레지아이피_가져오기 = CStr(레지키.GetValue(C_창이름 & "_SET"))
+                레지키.Close()
             Catch ex As Exception
                 레지아이피_가져오기 = "0"
             End Try

@@ -25,9 +25,10 @@ Public Class 플레이어_브라우저_폼
     End Sub
 
     Private Sub 컨트롤_폼_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         Me.Hide()
-        ' Cancelling every close keeps the form and its browser for reuse; only disposing the form
-        ' releases the browser.
+        ' Cancelling a user's close keeps the form and its browser for reuse; only disposing the
+        ' form releases the browser. A logoff or application exit is let through.
         e.Cancel = True
     End Sub
 
