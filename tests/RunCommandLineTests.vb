@@ -12,7 +12,7 @@ Public Class 명령줄실행Tests
         C_ADB.명령_실행("connect 192.0.2.10:5555")
         Directory.CreateDirectory(Path.Combine(C_실행경로, "SET"))
         If Not File.Exists(Path.Combine(C_실행경로, "SET", "기본설정.DMS")) Then File.WriteAllText(Path.Combine(C_실행경로, "SET", "기본설정.DMS"), "")
-        ' A copy whose name has capitals stands after the example in the list.
+        ' A copy whose name has capitals.
         Dim 사본 As String = Path.Combine(C_실행경로, "SCRIPT", "Demo.ST1")
         File.Copy(Path.Combine(C_실행경로, "SCRIPT", "데모게임.ST1"), 사본, True)
         Dim 정보 As New ProcessStartInfo("mono", "sysanex.exe " & 스크립 & " SDX-800 기본설정 start") With {.WorkingDirectory = C_실행경로, .UseShellExecute = False}
