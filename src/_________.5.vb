@@ -2,10 +2,11 @@ Partial Public Class 플레이어_제어_폼
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Hiding and cancelling keeps this form instance alive, so it can be shown again with its
-    ''' panel and tab state intact.
+    ''' Hiding and cancelling a user's close keeps this form instance alive, so it can be shown
+    ''' again with its panel and tab state intact; a logoff or application exit is let through.
     ''' </summary>
     Private Sub 제어_폼_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         Me.Hide()
         e.Cancel = True
     End Sub

@@ -103,9 +103,11 @@ Public Class 플레이어_컨트롤_폼
 
     End Sub
     ''' <summary>
-    ''' Closing only hides the form. The same instance is reused and shown again by 셋_뉴폼로드.
+    ''' A user's close only hides the form. The same instance is reused and shown again by
+    ''' 셋_뉴폼로드. A logoff or application exit is let through.
     ''' </summary>
     Private Sub 컨트롤_폼_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         Hide()
         e.Cancel = True
     End Sub

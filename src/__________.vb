@@ -46,9 +46,11 @@ Public Class 플레이어_이미지_폼
     End Sub
 
     ''' <summary>
-    ''' Closing only hides the form and keeps the instance, so 셋_뉴폼로드 can refill it later.
+    ''' A user's close only hides the form and keeps the instance, so 셋_뉴폼로드 can refill it
+    ''' later. A logoff or application exit is let through.
     ''' </summary>
     Private Sub 플레이어_이미지_폼_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Me.Hide()
     End Sub

@@ -29,8 +29,9 @@ Public Class 스크립_로그_폼
         If Visible Then 줄.EnsureVisible()
     End Sub
 
-    ''' <summary>Closing only hides the window, so 로그창 can show it again.</summary>
+    ''' <summary>A user's close only hides the window, so 로그창 can show it again; a logoff or application exit is let through.</summary>
     Private Sub 로그_폼_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         Hide()
         e.Cancel = True
     End Sub
