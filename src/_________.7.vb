@@ -227,7 +227,8 @@ Partial Public Class 플레이어_제어_폼
             Try
                 Dim Arg = My.Application.CommandLineArgs(2).ToLower
                 Au = 3
-                If 셋팅_선택_콤보.FindStringExact(Arg) >= 0 Then 셋팅_선택_콤보.SelectedIndex = 셋팅_선택_콤보.FindStringExact(Arg)
+                Dim 찾은번호 As Integer = 셋팅_선택_콤보.FindStringExact(Arg)
+                If 찾은번호 >= 0 Then 셋팅_선택_콤보.SelectedIndex = 찾은번호
             Catch ex As Exception
                 Au = -1
             End Try
