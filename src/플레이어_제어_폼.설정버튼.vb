@@ -52,7 +52,7 @@ Partial Public Class 플레이어_제어_폼
         sender.Refresh()
     End Sub
 
-    Private Sub 셋팅_시작_버튼1_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) _
+    Private Sub 오토시작_버튼_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) _
         Handles 오토시작_버튼.Paint
         If sender.Tag = 1 Then
             sender.Tag = 0
@@ -70,24 +70,24 @@ Partial Public Class 플레이어_제어_폼
         End If
     End Sub
 
-    Private Sub 셋팅_시작_버튼1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles 오토시작_버튼.MouseEnter
+    Private Sub 오토시작_버튼_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles 오토시작_버튼.MouseEnter
         sender.Tag = 1
         sender.Refresh()
     End Sub
 
-    Private Sub 셋팅_시작_버튼1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles 오토시작_버튼.MouseLeave
+    Private Sub 오토시작_버튼_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles 오토시작_버튼.MouseLeave
         sender.Tag = 0
         sender.Refresh()
     End Sub
 
 
-    Private Sub 셋팅_시작_버튼1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles 오토시작_버튼.MouseDown
+    Private Sub 오토시작_버튼_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles 오토시작_버튼.MouseDown
         sender.Tag = 2
         sender.Refresh()
     End Sub
 
 
-    Private Sub 셋팅_시작_버튼1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles 오토시작_버튼.MouseUp
+    Private Sub 오토시작_버튼_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles 오토시작_버튼.MouseUp
         sender.Tag = 0
         sender.Refresh()
     End Sub

@@ -260,7 +260,7 @@ Partial Public Class 플레이어_제어_폼
         제어컨트롤_패널.Focus()
     End Sub
 
-    Private Sub 시작_라벨_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles 오토시작_버튼.MouseClick
+    Private Sub 오토시작_버튼_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles 오토시작_버튼.MouseClick
         C_컨트롤폼.좌표적용_루틴()
         오토시작_루틴()
         제어컨트롤_패널.Focus()
