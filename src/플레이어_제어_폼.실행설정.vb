@@ -342,11 +342,11 @@ Partial Public Class 플레이어_제어_폼
         End If
 
     End Sub
-    Private Sub 미리보기_버튼_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles 미리보기_셋팅_버튼.MouseClick
+    Private Sub 미리보기_셋팅_버튼_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles 미리보기_셋팅_버튼.MouseClick
         If C_미리보기폼.Visible = False Then C_미리보기폼.Visible = True
         C_미리보기폼.셋_뉴폼로드()
     End Sub
-    Private Sub 미리보기_버튼_Click(sender As System.Object, e As System.EventArgs) Handles 미리보기_셋팅_버튼.Click
+    Private Sub 미리보기_셋팅_버튼_Click(sender As System.Object, e As System.EventArgs) Handles 미리보기_셋팅_버튼.Click
 
     End Sub
 
