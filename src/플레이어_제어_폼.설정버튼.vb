@@ -12,8 +12,8 @@ Partial Public Class 플레이어_제어_폼
             ' The hover outline is drawn only on the repaint right after MouseEnter. Any later
             ' repaint shows a plain button until the mouse enters again.
             sender.Tag = 0
-            Using blackpen As New Pen(Brushes.Gray, 1)
-                e.Graphics.DrawEllipse(blackpen, 0, 0, sender.Width - 1, sender.Height - 1)
+            Using grayPen As New Pen(Brushes.Gray, 1)
+                e.Graphics.DrawEllipse(grayPen, 0, 0, sender.Width - 1, sender.Height - 1)
             End Using
         ElseIf sender.Tag = 2 Then
             Using semiTransBrush As New SolidBrush(Color.FromArgb(180, 255, 255, 255))
@@ -56,8 +56,8 @@ Partial Public Class 플레이어_제어_폼
         Handles 오토시작_버튼.Paint
         If sender.Tag = 1 Then
             sender.Tag = 0
-            Using blackpen As New Pen(Brushes.Gray, 1)
-                e.Graphics.DrawRectangle(blackpen, 0, 0, sender.Width - 1, sender.Height - 1)
+            Using grayPen As New Pen(Brushes.Gray, 1)
+                e.Graphics.DrawRectangle(grayPen, 0, 0, sender.Width - 1, sender.Height - 1)
             End Using
         ElseIf sender.Tag = 2 Then
             Using semiTransBrush As New SolidBrush(Color.FromArgb(180, 255, 255, 255))
