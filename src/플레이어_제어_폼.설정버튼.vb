@@ -137,10 +137,8 @@ Partial Public Class 플레이어_제어_폼
             If System.IO.Directory.Exists(My.Application.Info.DirectoryPath & "\SET") = False Then
                 System.IO.Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\SET")
             End If
-            Dim Ar1()
-            Ar1 = System.IO.Directory.GetFiles(My.Application.Info.DirectoryPath & "\SET\", 셋팅_추가_이름_라벨.Text & "." & C_창이름 & "S")
             ' A profile with this name already exists for this window.
-            If Ar1.Length > 0 Then
+            If System.IO.Directory.GetFiles(My.Application.Info.DirectoryPath & "\SET\", 셋팅_추가_이름_라벨.Text & "." & C_창이름 & "S").Length > 0 Then
                 MsgBox("동일이름이 있습니다. 다시 입력하세요")
                 Exit Sub
             End If
@@ -159,9 +157,7 @@ Partial Public Class 플레이어_제어_폼
                 If System.IO.Directory.Exists(My.Application.Info.DirectoryPath & "\SET") = False Then
                     System.IO.Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\SET")
                 End If
-                Dim Ar1()
-                Ar1 = System.IO.Directory.GetFiles(My.Application.Info.DirectoryPath & "\SET\", 셋팅_추가_이름_라벨.Text & "." & C_창이름 & "S")
-                If Ar1.Length > 0 Then
+                If System.IO.Directory.GetFiles(My.Application.Info.DirectoryPath & "\SET\", 셋팅_추가_이름_라벨.Text & "." & C_창이름 & "S").Length > 0 Then
                     MsgBox("동일이름이 있습니다. 다시 입력하세요")
                     Exit Sub
                 End If
