@@ -207,9 +207,9 @@ Partial Public Class 플레이어_제어_폼
                     ' Auto start from the fourth command-line argument "start" happens only while
                     ' Au is 3. Au is reset to -1 after any selection, so it fires at most once.
                     If Au = 3 And My.Application.CommandLineArgs.Count > 3 Then
-                        Dim Ar As String = My.Application.CommandLineArgs.Item(3).ToLower
+                        Dim 시작인자 As String = My.Application.CommandLineArgs.Item(3).ToLower
                         Au = -1
-                        If Ar.ToLower = "start" Then
+                        If 시작인자 = "start" Then
                             자동_시작_루틴()
                         End If
                     End If
