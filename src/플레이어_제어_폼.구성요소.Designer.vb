@@ -2,8 +2,6 @@ Imports System.Threading
 Imports Microsoft.Win32
 Imports System.Drawing.Imaging
 Imports System.Runtime.InteropServices
-Imports AForge.Imaging
-Imports AForge.Imaging.Filters
 
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
