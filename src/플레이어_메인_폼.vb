@@ -399,7 +399,7 @@ Public Class 플레이어_메인_폼
         End If
     End Sub
 
-    Private Sub 이미지박스_배경색_바탕_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 플레이어_폼_배경색_바탕.Click
+    Private Sub 플레이어_폼_배경색_바탕_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 플레이어_폼_배경색_바탕.Click
 
     End Sub
 

@@ -24,7 +24,7 @@ Public Class 플레이어_브라우저_폼
 
     End Sub
 
-    Private Sub 컨트롤_폼_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub 플레이어_브라우저_폼_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         Me.Hide()
         ' Cancelling a user's close keeps the form and its browser for reuse; only disposing the
