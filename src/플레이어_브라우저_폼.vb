@@ -15,11 +15,11 @@ Public Class 플레이어_브라우저_폼
     Public Sub 셋_채팅()
 
         Me.Hide()
-        Dim 스캔 As String = ""
-        스크립_클래스_모듈.웹페이지생성2(3, 스캔)
+        Dim 페이지 As String = ""
+        스크립_클래스_모듈.웹페이지생성2(3, 페이지)
         ' DocumentText loads the page into a new document once the browser is ready; until then
         ' Document is Nothing or the old page, so nothing is written into it here.
-        웹브라우저.DocumentText = 스캔
+        웹브라우저.DocumentText = 페이지
         웹브라우저.Refresh()
 
     End Sub
