@@ -67,10 +67,8 @@ Module 플레이어_기본모듈
             Else
                 셋파일 = New System.IO.StreamReader(C_실행경로 & "\SET\" & C_다중파일리스트(C_다중파일번호) & "." & C_창이름 & "S")
                 C_제어폼.셋팅_선택_이름.Text = C_다중파일리스트(C_다중파일번호)
-                Dim buffer As String
                 Try
-                    buffer = 셋파일.ReadToEnd()
-                    설정_오픈_루틴 = buffer
+                    설정_오픈_루틴 = 셋파일.ReadToEnd()
                 Catch ex As Exception
                 End Try
             End If
@@ -82,10 +80,8 @@ Module 플레이어_기본모듈
             Else
                 셋파일 = New System.IO.StreamReader(C_실행경로 & "\SET\" & C_선택셋팅파일명 & "." & C_창이름 & "S")
                 C_제어폼.셋팅_선택_이름.Text = C_선택셋팅파일명
-                Dim buffer As String
                 Try
-                    buffer = 셋파일.ReadToEnd()
-                    설정_오픈_루틴 = buffer
+                    설정_오픈_루틴 = 셋파일.ReadToEnd()
                 Catch ex As Exception
                 End Try
             End If
