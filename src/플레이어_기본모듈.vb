@@ -35,9 +35,9 @@ Module 플레이어_기본모듈
     ''' read the window thread's X connection, and the two could block each other for good.
     ''' </summary>
     Public Sub Delay2_밀리초(ByVal Num As Single)
-        Dim Stime As Date = Now
-        Dim sTime1 As Integer = CInt(Num) '3000 = 3초 
-        Do While (Now - Stime).TotalMilliseconds <= sTime1
+        Dim 시작시각 As Date = Now
+        Dim 대기밀리초 As Integer = CInt(Num) '3000 = 3초 
+        Do While (Now - 시작시각).TotalMilliseconds <= 대기밀리초
             Sleep(20)
             If Not C_제어폼.InvokeRequired Then My.Application.DoEvents()
         Loop
