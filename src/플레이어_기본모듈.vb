@@ -114,23 +114,23 @@ Module 플레이어_기본모듈
     End Sub
 
     ''' <summary>
-    ''' 구분 1 writes the IP under the _IP key. Any other value writes 아이피 as the chosen setting under
+    ''' 구분 1 writes the IP under the _IP key. Any other value writes 값 as the chosen setting under
     ''' _SET. The value names must match the ones read below.
     ''' </summary>
-    Public Sub 레지아이피_저장(ByVal 구분 As Integer, ByVal 아이피 As String)
+    Public Sub 레지아이피_저장(ByVal 구분 As Integer, ByVal 값 As String)
         Try
             If 구분 = 1 Then
                 레지키 = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Ixtedex\" & C_창이름 & "_IP", True)
                 If 레지키 Is Nothing Then
                     레지키 = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Ixtedex\" & C_창이름 & "_IP", RegistryKeyPermissionCheck.ReadWriteSubTree)
                 End If
-                레지키.SetValue(C_창이름 & "_lP", 아이피)
+                레지키.SetValue(C_창이름 & "_lP", 값)
             Else
                 레지키 = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Ixtedex\" & C_창이름 & "_SET", True)
                 If 레지키 Is Nothing Then
                     레지키 = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Ixtedex\" & C_창이름 & "_SET", RegistryKeyPermissionCheck.ReadWriteSubTree)
                 End If
-                레지키.SetValue(C_창이름 & "_SET", 아이피)
+                레지키.SetValue(C_창이름 & "_SET", 값)
             End If
             레지키.Close()
         Catch ex As Exception
