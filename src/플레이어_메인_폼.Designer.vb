@@ -43,7 +43,7 @@ Partial Class 플레이어_메인_폼
         Me.작업창_최소화_버튼 = New System.Windows.Forms.Label()
         Me.플레이어_트레이 = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.트레이메뉴 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.IMD_보이기 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.트레이메뉴_보이기 = New System.Windows.Forms.ToolStripMenuItem()
         Me.기본이미지 = New System.Windows.Forms.PictureBox()
         Me.경고문보기 = New System.Windows.Forms.PictureBox()
         Me.접속폼_패널.SuspendLayout()
@@ -282,15 +282,15 @@ Partial Class 플레이어_메인_폼
         '
         '트레이메뉴
         '
-        Me.트레이메뉴.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.IMD_보이기})
+        Me.트레이메뉴.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.트레이메뉴_보이기})
         Me.트레이메뉴.Name = "트레이메뉴"
         Me.트레이메뉴.Size = New System.Drawing.Size(111, 26)
         '
-        'IMD_보이기
+        '트레이메뉴_보이기
         '
-        Me.IMD_보이기.Name = "IMD_보이기"
-        Me.IMD_보이기.Size = New System.Drawing.Size(110, 22)
-        Me.IMD_보이기.Text = "보이기"
+        Me.트레이메뉴_보이기.Name = "트레이메뉴_보이기"
+        Me.트레이메뉴_보이기.Size = New System.Drawing.Size(110, 22)
+        Me.트레이메뉴_보이기.Text = "보이기"
         '
         '기본이미지
         '
@@ -371,7 +371,7 @@ Partial Class 플레이어_메인_폼
     Friend WithEvents 작업창_최소화_버튼 As System.Windows.Forms.Label
     Friend WithEvents 플레이어_트레이 As System.Windows.Forms.NotifyIcon
     Friend WithEvents 트레이메뉴 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents IMD_보이기 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 트레이메뉴_보이기 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 키코드_리스트 As System.Windows.Forms.ListBox
     Friend WithEvents 기본이미지 As System.Windows.Forms.PictureBox
     Friend WithEvents 경고문보기 As System.Windows.Forms.PictureBox

@@ -329,7 +329,7 @@ Public Class 플레이어_메인_폼
         Me.Visible = False
     End Sub
 
-    Private Sub IMD_보이기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IMD_보이기.Click
+    Private Sub 트레이메뉴_보이기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 트레이메뉴_보이기.Click
         플레이어_트레이.Visible = False
         Me.Visible = True
     End Sub

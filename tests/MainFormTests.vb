@@ -97,7 +97,7 @@ Public Class 메인폼Tests
     Public Sub 최소화하면_트레이로_숨고_보이기로_돌아온다()
         클릭(메인.작업창_최소화_버튼)
         Assert.IsFalse(메인.Visible)
-        메인.IMD_보이기.PerformClick()
+        메인.트레이메뉴_보이기.PerformClick()
         Assert.IsTrue(메인.Visible)
         Assert.IsFalse(메인.플레이어_트레이.Visible)
     End Sub
