@@ -123,13 +123,13 @@ Public Class 플레이어_접속_폼
     End Sub
 #End Region
 #Region "부속폼조작"
-    Private Sub 기본폰연결_라벨_라벨_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles 기본폰연결_라벨.MouseClick
+    Private Sub 기본폰연결_라벨_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles 기본폰연결_라벨.MouseClick
 
         백그라운드_기본폰연결_루틴()
 
     End Sub
 
-    Private Sub 기본폰리셋_라벨_라벨_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles 기본폰리셋_라벨.MouseClick
+    Private Sub 기본폰리셋_라벨_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles 기본폰리셋_라벨.MouseClick
 
         ' Lets the click repaint before the ADB server is killed.
         My.Application.DoEvents()
