@@ -24,15 +24,15 @@ Public Class 플레이어_접속_폼
             ' Au is 1 only when Load matched the script argument. The second argument is then
             ' compared with the name column, which is Cells(1), not the address.
             If Au = 1 And My.Application.CommandLineArgs.Count > 1 Then
-                Dim 기기아이피 As String = My.Application.CommandLineArgs(1).ToLower
+                Dim 기기이름 As String = My.Application.CommandLineArgs(1).ToLower
                 If 디바이스_리스트_뷰.RowCount = 0 Then
                     Au = -1
                     Exit Sub
                 End If
-                For 기기검색 As Integer = 0 To 디바이스_리스트_뷰.RowCount - 1
+                For 행번호 As Integer = 0 To 디바이스_리스트_뷰.RowCount - 1
 
-                    If 디바이스_리스트_뷰.Rows(기기검색).Cells(1).Value.ToString.ToLower = 기기아이피 Then
-                        디바이스_리스트_뷰.Rows(기기검색).Selected = True
+                    If 디바이스_리스트_뷰.Rows(행번호).Cells(1).Value.ToString.ToLower = 기기이름 Then
+                        디바이스_리스트_뷰.Rows(행번호).Selected = True
                         백그라운드_WIFI연결_루틴()
                         Delay2_밀리초(500)
                         메세지_패널.Visible = False
