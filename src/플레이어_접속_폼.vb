@@ -394,12 +394,12 @@ Public Class 플레이어_접속_폼
                 For index = 0 To C_ADB.제어디바이스리스트.Count - 1
 
                     Try
-                        Dim HK(1) As String
+                        Dim 행(1) As String
                         ' Both device lists are read at the same index, and the grid's first
                         ' column is the address while the second is the name.
-                        HK(0) = C_ADB.제어디바이스리스트(index)
-                        HK(1) = C_ADB.제어디바이스리스트명(index)
-                        디바이스_리스트_뷰.Rows.Add(HK)
+                        행(0) = C_ADB.제어디바이스리스트(index)
+                        행(1) = C_ADB.제어디바이스리스트명(index)
+                        디바이스_리스트_뷰.Rows.Add(행)
 
                     Catch ex As Exception
 
