@@ -489,9 +489,9 @@ Public Class 플레이어_접속_폼
         와이파이주소_라벨.Focus()
         If File.Exists(My.Application.Info.DirectoryPath & "\SCRIPT\" & C_접속폼.스크립트이름_콤보.SelectedItem & "_MAIN.PNG") = True Then
             Try
-                Using 스크립트이미지 As System.IO.FileStream = New System.IO.FileStream(My.Application.Info.DirectoryPath & "\SCRIPT\" & C_접속폼.스크립트이름_콤보.SelectedItem & "_MAIN.PNG", System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                    Dim MyImage As Image = System.Drawing.Image.FromStream(스크립트이미지)
-                    스크립트이미지.Close()
+                Using 이미지파일 As System.IO.FileStream = New System.IO.FileStream(My.Application.Info.DirectoryPath & "\SCRIPT\" & C_접속폼.스크립트이름_콤보.SelectedItem & "_MAIN.PNG", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    Dim MyImage As Image = System.Drawing.Image.FromStream(이미지파일)
+                    이미지파일.Close()
                     플레이어_메인_폼.플레이어_폼_배경색_바탕.Image = CType(MyImage.Clone, Image)
                     MyImage.Dispose()
                 End Using
@@ -520,9 +520,9 @@ Public Class 플레이어_접속_폼
             ' fails to load.
             If File.Exists(My.Application.Info.DirectoryPath & "\SCRIPT\" & C_접속폼.스크립트이름_콤보.SelectedItem & ".ICO") = True Then
                 Dim LoadPath As String = My.Application.Info.DirectoryPath & "\SCRIPT\" & C_접속폼.스크립트이름_콤보.SelectedItem & ".ICO"
-                Dim GetImage As Icon = New Icon(LoadPath)
-                플레이어_메인_폼.플레이어_트레이.Icon = GetImage
-                플레이어_메인_폼.Icon = GetImage
+                Dim 스크립트아이콘 As Icon = New Icon(LoadPath)
+                플레이어_메인_폼.플레이어_트레이.Icon = 스크립트아이콘
+                플레이어_메인_폼.Icon = 스크립트아이콘
                 플레이어_메인_폼.Activate()
             Else
                 플레이어_메인_폼.플레이어_트레이.Icon = C_제어폼.Icon
