@@ -413,8 +413,8 @@ Public Class 플레이어_컨트롤_폼
                         C_스크립.컨트롤변수(j - 9).체크_컨트롤.Checked = IIf(설정배열(j) = "1", True, False)
                         C_스크립.컨트롤변수(j - 9).기본값 = 설정배열(j)
                     ElseIf C_스크립.컨트롤변수(j - 9).타입 = 1 Then
-                        C_스크립.컨트롤변수(j - 9).콤보_컨트롤.SelectedItem = Trim(설정배열(j).ToString)
-                        C_스크립.컨트롤변수(j - 9).기본값 = Trim(설정배열(j).ToString)
+                        C_스크립.컨트롤변수(j - 9).콤보_컨트롤.SelectedItem = Trim(설정배열(j))
+                        C_스크립.컨트롤변수(j - 9).기본값 = Trim(설정배열(j))
                     ElseIf C_스크립.컨트롤변수(j - 9).타입 = 2 Then
                         C_스크립.컨트롤변수(j - 9).텍스트_컨트롤.Text = 설정배열(j)
                         C_스크립.컨트롤변수(j - 9).기본값 = 설정배열(j)
@@ -621,13 +621,11 @@ Public Class 플레이어_컨트롤_폼
     ''' Scales from the 800×480 base. For example, with 게임해상도.X = 1280, 100 becomes 160.
     ''' </summary>
     Private Function XX(ByVal 값 As Integer) As Integer
-        Dim 값좌표X As Integer = 값 * (C_컨트롤폼.게임해상도.X / 800)
-        Return 값좌표X
+        Return 값 * (C_컨트롤폼.게임해상도.X / 800)
     End Function
 
     Private Function YY(ByVal 값 As Integer) As Integer
-        Dim 값좌표Y As Integer = 값 * (C_컨트롤폼.게임해상도.Y / 480)
-        Return 값좌표Y
+        Return 값 * (C_컨트롤폼.게임해상도.Y / 480)
     End Function
 
     Private Sub 설정_컨트롤_패널_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles 설정_컨트롤_패널.Paint
