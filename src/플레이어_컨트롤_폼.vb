@@ -143,7 +143,7 @@ Public Class 플레이어_컨트롤_폼
         Call 셋_뉴_폼_변수값로딩()
         Call 셋_뉴_폼체인지(탭)
 
-        Dim 최대크기 As Integer = 0
+        Dim 최대탭 As Integer = 0
 
         C_제어폼.탭_버튼0.Visible = False : C_제어폼.탭_버튼1.Visible = False : C_제어폼.탭_버튼2.Visible = False
         C_제어폼.탭_버튼3.Visible = False : C_제어폼.탭_버튼4.Visible = False : C_제어폼.탭_버튼5.Visible = False
@@ -153,10 +153,10 @@ Public Class 플레이어_컨트롤_폼
         Dim 넓이계산 As Integer = 0
         If C_스크립.컨트롤변수.Count > 1 Then
             For i = 1 To C_스크립.컨트롤변수.Count - 1
-                ' 최대크기 is the highest tab number used. Buttons 0 and 1 appear together only when
+                ' 최대탭 is the highest tab number used. Buttons 0 and 1 appear together only when
                 ' an option sits on tab 1 or higher, so a single-tab script shows no tab buttons.
                 ' Tabs above 11 get no button.
-                If 최대크기 <= C_스크립.컨트롤변수(i).탭 Then 최대크기 = C_스크립.컨트롤변수(i).탭
+                If 최대탭 <= C_스크립.컨트롤변수(i).탭 Then 최대탭 = C_스크립.컨트롤변수(i).탭
                 ' The width is the rightmost edge of any option. It sets the main window size
                 ' below.
                 If 넓이계산 < (C_스크립.컨트롤변수(i).위치.X + C_스크립.컨트롤변수(i).위치.Width) Then 넓이계산 = (C_스크립.컨트롤변수(i).위치.X + C_스크립.컨트롤변수(i).위치.Width)
@@ -165,37 +165,37 @@ Public Class 플레이어_컨트롤_폼
 
         플레이어_메인_폼.레이븐창_확대축소(3, 넓이계산 + C_창두께 * 2 + 52)
 
-        If 최대크기 > 0 Then
+        If 최대탭 > 0 Then
             C_제어폼.탭_버튼0.Visible = True : C_제어폼.탭_버튼1.Visible = True
         End If
-        If 최대크기 > 1 Then
+        If 최대탭 > 1 Then
             C_제어폼.탭_버튼2.Visible = True
         End If
-        If 최대크기 > 2 Then
+        If 최대탭 > 2 Then
             C_제어폼.탭_버튼3.Visible = True
         End If
-        If 최대크기 > 3 Then
+        If 최대탭 > 3 Then
             C_제어폼.탭_버튼4.Visible = True
         End If
-        If 최대크기 > 4 Then
+        If 최대탭 > 4 Then
             C_제어폼.탭_버튼5.Visible = True
         End If
-        If 최대크기 > 5 Then
+        If 최대탭 > 5 Then
             C_제어폼.탭_버튼6.Visible = True
         End If
-        If 최대크기 > 6 Then
+        If 최대탭 > 6 Then
             C_제어폼.탭_버튼7.Visible = True
         End If
-        If 최대크기 > 7 Then
+        If 최대탭 > 7 Then
             C_제어폼.탭_버튼8.Visible = True
         End If
-        If 최대크기 > 8 Then
+        If 최대탭 > 8 Then
             C_제어폼.탭_버튼9.Visible = True
         End If
-        If 최대크기 > 9 Then
+        If 최대탭 > 9 Then
             C_제어폼.탭_버튼10.Visible = True
         End If
-        If 최대크기 > 10 Then
+        If 최대탭 > 10 Then
             C_제어폼.탭_버튼11.Visible = True
         End If
 
@@ -478,13 +478,13 @@ Public Class 플레이어_컨트롤_폼
     End Sub
     Public Sub 설정_리스트출력_루틴()
 
-        Dim 바로저장 As String = ""
-        바로저장 = 가상에뮬_선택.기기이름 & " (" & C_ADB.해상도.X & "×" & C_ADB.해상도.Y & ")"
+        Dim 기기정보 As String = ""
+        기기정보 = 가상에뮬_선택.기기이름 & " (" & C_ADB.해상도.X & "×" & C_ADB.해상도.Y & ")"
 
         ' With 다중설정사용 selected, the status label and the speed and recognition controls are not
         ' refreshed.
         If Trim(C_선택셋팅파일명) <> "다중설정사용" Then
-            플레이어_메인_폼.상황_라벨.Text = 바로저장
+            플레이어_메인_폼.상황_라벨.Text = 기기정보
             C_제어폼.재접속시간_라벨.Text = Trim(C_제어폼.C_재실행타임)
             C_제어폼.스피드_조정_루틴(0)
             C_제어폼.인식률_조정_루틴(0)
@@ -548,7 +548,7 @@ Public Class 플레이어_컨트롤_폼
         컨트롤.콤보_컨트롤.Items.Clear()
         Dim 폭길이 As Integer
 
-        Dim 긴글자크기 As Integer
+        Dim 글자크기 As Integer
         Dim node As L_TREENode
         Try
             Dim A As String = C_스크립.좌표변수.Nodes(노드명).Name
@@ -566,8 +566,8 @@ Public Class 플레이어_컨트롤_폼
         Try
             For i = 0 To node.Nodes.Count - 1
                 컨트롤.콤보_컨트롤.Items.Add(Trim(node.Nodes(i).Name))
-                긴글자크기 = Len(Trim(node.Nodes(i).Name))
-                If 최대글자크기 < 긴글자크기 Then 최대글자크기 = 긴글자크기
+                글자크기 = Len(Trim(node.Nodes(i).Name))
+                If 최대글자크기 < 글자크기 Then 최대글자크기 = 글자크기
             Next
             폭길이 = (최대글자크기 * 12)
         Catch ex As Exception
