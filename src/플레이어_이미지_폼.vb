@@ -134,21 +134,21 @@ Public Class 플레이어_이미지_폼
 
     Public Sub 셋_리사이즈()
 
-        Dim hscroll_최대영역값 As Integer = 200
+        Dim vscroll_최대영역값 As Integer = 200
 
         ' With no entries, Last throws and the 200 fallback is kept.
         Try
-            hscroll_최대영역값 = 이미지목록_탑.Last.Y + 100
+            vscroll_최대영역값 = 이미지목록_탑.Last.Y + 100
         Catch ex As Exception
 
         End Try
 
-        If hscroll_최대영역값 <> 0 Then
+        If vscroll_최대영역값 <> 0 Then
             Try
                 ' The reachable scroll value is content height minus panel height, plus 6. Last Y
                 ' 500 gives content 600; with the panel 323 high, Maximum is 382 and the reachable
                 ' top is 283.
-                Dim 최대값 As Integer = hscroll_최대영역값 - 픽쳐박스.Height
+                Dim 최대값 As Integer = vscroll_최대영역값 - 픽쳐박스.Height
                 If 최대값 < 0 Then 최대값 = 0
                 스크롤바_수직_컨트롤.Maximum = 최대값 + 스크롤바_수직_컨트롤.LargeChange + 5
 
@@ -156,7 +156,7 @@ Public Class 플레이어_이미지_폼
 
             End Try
             Try
-                For i As Integer = 0 To hscroll_최대영역값 - 1
+                For i As Integer = 0 To vscroll_최대영역값 - 1
 
                 Next
             Catch ex As Exception
