@@ -1,5 +1,5 @@
 ''' <summary>
-''' One option of a script in the control panel (SCRIPT.md, Option controls). 타입 0 check box,
+''' One option of a script in the control panel. 타입 0 check box,
 ''' 1 combo box, 2 text box, 3 value label, 4 caption only, 5 picture. Text is the caption.
 ''' </summary>
 Public Class 옵션_컨트롤
