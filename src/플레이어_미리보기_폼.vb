@@ -34,7 +34,7 @@ Public Class 플레이어_미리보기_폼
         미리보기_창.Refresh()
     End Sub
 
-    Private Sub 좌표설정_폼_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub 플레이어_미리보기_폼_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is refused while 사진로딩완료 is 0, that is until the fetch that 셋_뉴폼로드 starts
         ' has ended, whether it brought a screenshot or not.
         If 사진로딩완료 = 0 Then
@@ -42,7 +42,7 @@ Public Class 플레이어_미리보기_폼
         End If
     End Sub
 
-    Private Sub 좌표설정_폼_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub 플레이어_미리보기_폼_Load(sender As Object, e As EventArgs) Handles MyBase.Load
     End Sub
 
     Sub 미리보기용_백그라운드_스타트_루틴(구분 As Integer)
@@ -240,7 +240,7 @@ Public Class 플레이어_미리보기_폼
         C_플레이어_브라우저폼.Hide()
     End Sub
 
-    Private Sub 일대일보기버튼_Click(sender As Object, e As EventArgs) Handles 일대일_이미지보기_버튼.Click
+    Private Sub 일대일_이미지보기_버튼_Click(sender As Object, e As EventArgs) Handles 일대일_이미지보기_버튼.Click
         ' 스트1 is the main form's size minus the box's size. Adding it to the bitmap size makes the
         ' box show the image 1:1. Before the first screenshot there is nothing to show.
         If 비트맵 Is Nothing Then Exit Sub
