@@ -62,7 +62,7 @@ Public Class 플레이어_미리보기_폼
         Select Case ADB구분
             Case 1 '미리보기 사진 뽑아오기
                 ADB리턴 = C_ADB.COM_RAW("SET\" & C_선택셋팅파일명 & "." & C_스크립.게임이니셜 & "P", "")
-                If ADB리턴 Then 비트맵 = CType(C_ADB.RAW2IMG(0, "SET\" & C_선택셋팅파일명 & "." & C_스크립.게임이니셜 & "P"), Bitmap)
+                If ADB리턴 Then 비트맵 = C_ADB.RAW2IMG(0, "SET\" & C_선택셋팅파일명 & "." & C_스크립.게임이니셜 & "P")
             Case 2 '시작아이콘 위치 설정하기
         End Select
     End Sub
