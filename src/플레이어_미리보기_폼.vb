@@ -241,11 +241,11 @@ Public Class 플레이어_미리보기_폼
     End Sub
 
     Private Sub 일대일_이미지보기_버튼_Click(sender As Object, e As EventArgs) Handles 일대일_이미지보기_버튼.Click
-        ' 스트1 is the main form's size minus the box's size. Adding it to the bitmap size makes the
+        ' 여백 is the main form's size minus the box's size. Adding it to the bitmap size makes the
         ' box show the image 1:1. Before the first screenshot there is nothing to show.
         If 비트맵 Is Nothing Then Exit Sub
-        Dim 스트1 As Point = New Point(플레이어_메인_폼.Width - 미리보기_창.Width, 플레이어_메인_폼.Height - 미리보기_창.Height)
-        플레이어_메인_폼.Size = New Point(비트맵.Width + 스트1.X, 비트맵.Height + 스트1.Y)
+        Dim 여백 As Point = New Point(플레이어_메인_폼.Width - 미리보기_창.Width, 플레이어_메인_폼.Height - 미리보기_창.Height)
+        플레이어_메인_폼.Size = New Point(비트맵.Width + 여백.X, 비트맵.Height + 여백.Y)
         스케일X = 1.0
         스케일Y = 1.0
     End Sub
