@@ -37,11 +37,11 @@ Partial Public Class C_MACRO_SET
     ' Index 0 is the hidden dummy the control panel expects; the script's options follow from 1.
     Public 컨트롤변수 As New List(Of 옵션_컨트롤) From {New 옵션_컨트롤}
     Public 컨트롤밑줄(11, 9) As Integer
-    ' One entry per 스텝 record, in file order: 제목, 타입, 대상, 값, 딜레이, 성공, 실패 (SCRIPT.md).
+    ' One entry per 스텝 record, in file order: 제목, 타입, 대상, 값, 딜레이, 성공, 실패.
     Public 스텝변수 As New List(Of String())
 
     ''' <summary>
-    ''' Reads a .ST1 (SCRIPT.md): 12 header lines, then one record a line, fields split by ↔.
+    ''' Reads a .ST1: 12 header lines, then one record a line, fields split by ↔.
     ''' False for a missing file, a short header, a field that is not a number, an unknown
     ''' record, a record with too few fields, an unknown parent or bad Base64.
     ''' </summary>
@@ -152,7 +152,7 @@ Partial Public Class C_MACRO_SET
     End Function
 
     ''' <summary>
-    ''' Script pixels to device pixels (SCRIPT.md, Coordinates). Y and height scale by 해상도배율(1);
+    ''' Script pixels to device pixels. Y and height scale by 해상도배율(1);
     ''' X and width by 해상도배율(0), X kept from the left edge (XYDEF2 0), the centre (1) or the
     ''' right edge (2) of C_컨트롤폼.게임해상도. For example, 배율 1.5 on a 1600-wide game maps X 700 with
     ''' XYDEF2 2 to 1600 - 100 * 1.5 = 1450.

@@ -1,7 +1,7 @@
 Imports System.Threading
 
 ''' <summary>
-''' Runs the selected script (SCRIPT.md, "A run"). Never shown: it holds the run worker, the run
+''' Runs the selected script. Never shown: it holds the run worker, the run
 ''' flags the control form sets, and the window handle through which the worker reaches the UI
 ''' thread (Mono's X11 driver is not thread-safe, so every control is touched there).
 ''' </summary>
