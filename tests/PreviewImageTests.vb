@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>The preview and the image window (issue 5) as the control form opens them; then the recapture rule.</summary>
+''' <summary>The preview and the image window as the control form opens them; then the recapture rule.</summary>
 <TestFixture>
 Public Class 미리보기이미지Tests
     Private ReadOnly 폰화면 As String = Path.Combine(C_실행경로, "ADB", "device", "EMU0001", "screen.png")

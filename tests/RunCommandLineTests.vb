@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 6, job 8: the command line `sysanex.exe &lt;script&gt; &lt;phone name&gt; &lt;setting&gt; start` runs a
+''' The command line `sysanex.exe &lt;script&gt; &lt;phone name&gt; &lt;setting&gt; start` runs a
 ''' second program, which connects to the stand-in phone over Wi-Fi and starts the script with no click.
 ''' </summary>
 <TestFixture>

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Running a script (issue 6): the jobs through the control form's own buttons, then the rules of the
+''' Running a script: the jobs through the control form's own buttons, then the rules of the
 ''' step types, run one step after another on the test thread.
 ''' </summary>
 <TestFixture>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The script model (issue 4): the example script through the connect screen, the control panel and
+''' The script model: the example script through the connect screen, the control panel and
 ''' the setting buttons, then the rules of C_MACRO_SET.
 ''' </summary>
 <TestFixture>
