@@ -9,11 +9,11 @@ Public Module 스크립_클래스_모듈
 
     ''' <summary>
     ''' 모드 3 makes the chat page: the script's chat address (line 8) in a frame filling the page.
-    ''' Other modes leave 스캔 as it is.
+    ''' Other modes leave 페이지 as it is.
     ''' </summary>
-    Public Sub 웹페이지생성2(ByVal 모드 As Integer, ByRef 스캔 As String)
+    Public Sub 웹페이지생성2(ByVal 모드 As Integer, ByRef 페이지 As String)
         If 모드 = 3 Then
-            스캔 = "<html style=""height:100%""><head><meta charset=""utf-8""></head>" &
+            페이지 = "<html style=""height:100%""><head><meta charset=""utf-8""></head>" &
                    "<body style=""margin:0;height:100%;overflow:hidden"">" &
                    "<iframe src=""" & C_스크립.채팅주소.Replace("&", "&amp;").Replace("""", "&quot;") & """ style=""border:0;width:100%;height:100%""></iframe>" &
                    "</body></html>"

@@ -312,14 +312,14 @@ Public Class 스크립모델Tests
         Dim 채팅 As New C_MACRO_SET
         Assert.IsTrue(채팅.스크립_불러오기_루틴(임시스크립("채팅", 줄)))
         Assert.AreEqual(1, 채팅.스크립채팅)
-        Dim 원래 = C_스크립, 스캔 As String = ""
+        Dim 원래 = C_스크립, 페이지 As String = ""
         C_스크립 = 채팅
         Try
-            웹페이지생성2(3, 스캔)
+            웹페이지생성2(3, 페이지)
         Finally
             C_스크립 = 원래
         End Try
-        StringAssert.Contains("<iframe src=""http://chat.example/방?a=1&amp;b=2""", 스캔)
+        StringAssert.Contains("<iframe src=""http://chat.example/방?a=1&amp;b=2""", 페이지)
     End Sub
 
     <Test>
