@@ -8,7 +8,7 @@ Module 플레이어_기본모듈
     Public C_창타이틀 As String = "게임"
     Public C_창두께 As Integer = SystemInformation.FrameBorderSize.Width
     Public C_창캡션 As Integer = SystemInformation.CaptionHeight
-    Public Au As Integer = 0
+    Public 자동시작_단계 As Integer = 0
 
     Public C_제어폼 As New 플레이어_제어_폼
     Public C_접속폼 As New 플레이어_접속_폼

@@ -21,12 +21,12 @@ Public Class 플레이어_접속_폼
     Private Sub 플레이어_접속_폼_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
 
         Try
-            ' Au is 1 only when Load matched the script argument. The second argument is then
+            ' 자동시작_단계 is 1 only when Load matched the script argument. The second argument is then
             ' compared with the name column, which is Cells(1), not the address.
-            If Au = 1 And My.Application.CommandLineArgs.Count > 1 Then
+            If 자동시작_단계 = 1 And My.Application.CommandLineArgs.Count > 1 Then
                 Dim 기기이름 As String = My.Application.CommandLineArgs(1).ToLower
                 If 디바이스_리스트_뷰.RowCount = 0 Then
-                    Au = -1
+                    자동시작_단계 = -1
                     Exit Sub
                 End If
                 For 행번호 As Integer = 0 To 디바이스_리스트_뷰.RowCount - 1
@@ -38,7 +38,7 @@ Public Class 플레이어_접속_폼
                         메세지_패널.Visible = False
                         ' The Wi-Fi routine set Tag to 2, so this call starts job 3, the Wi-Fi
                         ' connect.
-                        Au = 2
+                        자동시작_단계 = 2
                         메세지_처리_루틴()
                         Delay2_밀리초(500)
                         Exit For
@@ -49,7 +49,7 @@ Public Class 플레이어_접속_폼
 
         Catch ex As Exception
             ' An empty cell or any other error here turns automatic start off.
-            Au = -1
+            자동시작_단계 = -1
         End Try
 
     End Sub
@@ -80,7 +80,7 @@ Public Class 플레이어_접속_폼
         Try
             ' The first argument names the script. The loop waits for the device list to be
             ' filled, up to 100 passes of a 100 ms delay, which is about 10 seconds.
-            If Au = 0 And My.Application.CommandLineArgs.Count > 0 Then
+            If 자동시작_단계 = 0 And My.Application.CommandLineArgs.Count > 0 Then
 
                 Dim 선택대기시간 As Integer = 0
 
@@ -88,7 +88,7 @@ Public Class 플레이어_접속_폼
                     Delay2_밀리초(100)
                     선택대기시간 += 1
                     If 선택중 = True Then Exit Do
-                    If 선택대기시간 > 100 Then Au = -1 : Exit Sub
+                    If 선택대기시간 > 100 Then 자동시작_단계 = -1 : Exit Sub
                 Loop
 
                 ' The entry that equals the argument without regard to case, as Windows file names
@@ -101,22 +101,22 @@ Public Class 플레이어_접속_폼
 
                 Try
                     If 스크립트이름_콤보.SelectedItem.ToString.ToLower = My.Application.CommandLineArgs(0).ToLower Then
-                        Au = 1
+                        자동시작_단계 = 1
                     End If
                 Catch ex As Exception
 
                 End Try
                 ' Any result other than a match ends automatic start with -1.
-                If Au = 0 Then Au = -1
-                ' Mono raises Shown during the wait above, before Au is 1, so the phone is picked here.
-                If Au = 1 Then OnShown(EventArgs.Empty)
+                If 자동시작_단계 = 0 Then 자동시작_단계 = -1
+                ' Mono raises Shown during the wait above, before 자동시작_단계 is 1, so the phone is picked here.
+                If 자동시작_단계 = 1 Then OnShown(EventArgs.Empty)
 
 
             End If
 
         Catch ex As Exception
 
-            Au = -1
+            자동시작_단계 = -1
         End Try
 
 
@@ -387,7 +387,7 @@ Public Class 플레이어_접속_폼
                 End Try
                 If C_ADB.제어디바이스리스트.Count = 0 Then
                     플레이어_메인_폼.상황_라벨.Text = "연결된 디바이스 없음"
-                    ' Leaving here keeps 선택중 False, so the wait loop in Load runs out and sets Au
+                    ' Leaving here keeps 선택중 False, so the wait loop in Load runs out and sets 자동시작_단계
                     ' to -1.
                     Exit Sub
                 End If

@@ -205,10 +205,10 @@ Partial Public Class 플레이어_제어_폼
                 플레이어_메인_폼.메인_타이틀.Text = C_창타이틀 & 버전
                 Try
                     ' Auto start from the fourth command-line argument "start" happens only while
-                    ' Au is 3. Au is reset to -1 after any selection, so it fires at most once.
-                    If Au = 3 And My.Application.CommandLineArgs.Count > 3 Then
+                    ' 자동시작_단계 is 3. 자동시작_단계 is reset to -1 after any selection, so it fires at most once.
+                    If 자동시작_단계 = 3 And My.Application.CommandLineArgs.Count > 3 Then
                         Dim 시작인자 As String = My.Application.CommandLineArgs.Item(3).ToLower
-                        Au = -1
+                        자동시작_단계 = -1
                         If 시작인자 = "start" Then
                             자동_시작_루틴()
                         End If
@@ -216,7 +216,7 @@ Partial Public Class 플레이어_제어_폼
                 Catch ex As Exception
 
                 End Try
-                Au = -1
+                자동시작_단계 = -1
             End If
 
         End If

@@ -219,22 +219,22 @@ Partial Public Class 플레이어_제어_폼
             If 셋팅_선택_리스트뷰.Items(A).Checked = True Then C_다중파일리스트.Add(셋팅_선택_리스트뷰.Items(A).SubItems(1).Text)
         Next
 
-        ' When Au is 2 and a third command-line argument exists, it picks the setting by name
+        ' When 자동시작_단계 is 2 and a third command-line argument exists, it picks the setting by name
         ' without regard to case. Otherwise the saved index is used while it is still within the
         ' list, with the default as fallback.
-        If Au = 2 And My.Application.CommandLineArgs.Count > 2 Then
+        If 자동시작_단계 = 2 And My.Application.CommandLineArgs.Count > 2 Then
 
             Try
                 Dim Arg = My.Application.CommandLineArgs(2).ToLower
-                Au = 3
+                자동시작_단계 = 3
                 Dim 찾은번호 As Integer = 셋팅_선택_콤보.FindStringExact(Arg)
                 If 찾은번호 >= 0 Then 셋팅_선택_콤보.SelectedIndex = 찾은번호
             Catch ex As Exception
-                Au = -1
+                자동시작_단계 = -1
             End Try
 
         Else
-            Au = -1
+            자동시작_단계 = -1
 
 
             Dim 저장번호 As Integer = CInt(Val(레지아이피_가져오기(2)))
