@@ -408,7 +408,6 @@ Public Class 플레이어_메인_폼
         ' Each line is drawn in black at four 1-pixel offsets and then in colour at the centre,
         ' giving an outlined text. 틱 is the scrolling X offset.
         If 접속폼_패널.Visible Then
-            Dim brush As New SolidBrush(System.Drawing.Color.FromArgb(150, 100, 80, 80))
             e.Graphics.DrawString("카카오토는 무료배포 프로그램이며, 제작된 매크로파일도 무료배포에 동의하였습니다.", New Font("돋움", 11), Brushes.Black, 틱, 30)
             e.Graphics.DrawString("카카오토는 무료배포 프로그램이며, 제작된 매크로파일도 무료배포에 동의하였습니다.", New Font("돋움", 11), Brushes.Black, 틱 + 2, 30)
             e.Graphics.DrawString("카카오토는 무료배포 프로그램이며, 제작된 매크로파일도 무료배포에 동의하였습니다.", New Font("돋움", 11), Brushes.Black, 틱, 32)
