@@ -142,12 +142,12 @@ Partial Public Class C_MACRO_SET
     ''' <summary>
     ''' The node named 이름 at any depth of 좌표변수, else of 이미지변수; Nothing when neither has it.
     ''' 시작 and 깊이 come as the callers pass them ("0", -99): both trees are searched whole.
-    ''' KET is 1 when found, else 0.
+    ''' 찾은여부 is 1 when found, else 0.
     ''' </summary>
-    Public Function 배열검색2노드_루틴(ByVal 이름 As String, ByVal 시작 As String, ByRef KET As Integer, ByVal 깊이 As Integer) As L_TREENode
+    Public Function 배열검색2노드_루틴(ByVal 이름 As String, ByVal 시작 As String, ByRef 찾은여부 As Integer, ByVal 깊이 As Integer) As L_TREENode
         Dim 노드 As L_TREENode = 노드_검색(좌표변수, 이름)
         If 노드 Is Nothing Then 노드 = 노드_검색(이미지변수, 이름)
-        KET = IIf(노드 Is Nothing, 0, 1)
+        찾은여부 = IIf(노드 Is Nothing, 0, 1)
         Return 노드
     End Function
 

@@ -62,14 +62,14 @@ Partial Public Class 플레이어_제어_폼
 
         End Try
 
-        Dim KET As Integer
+        Dim 찾은여부 As Integer
         Dim TREENODE As L_TREENode
         If C_스크립.컨트롤변수.Count > 1 Then
 
             ' Index 0 of 컨트롤변수 is skipped. Only entries of type 3 (text) and type 5 (image) are
             ' refreshed from their linked node. If the node lookup fails, the old value is kept.
             For A = 1 To (C_스크립.컨트롤변수.Count - 1)
-                TREENODE = C_스크립.배열검색2노드_루틴(C_스크립.컨트롤변수(A).연동변수, "0", KET, -99)
+                TREENODE = C_스크립.배열검색2노드_루틴(C_스크립.컨트롤변수(A).연동변수, "0", 찾은여부, -99)
                 If C_스크립.컨트롤변수(A).타입 = 3 Then
 
                     Try
